@@ -1,0 +1,176 @@
+''' <summary>
+''' Settings panel for the rotate and flip choices of a profile; each group of four radio buttons
+''' maps to one enum field of RotateFlip.
+''' </summary>
+Friend Class RotateAndFlipOptionsControl
+
+    Implements IImageSettingControl
+
+    Private Sub RotateAndFlipOptionsControl_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+
+#Region "Events"
+
+    Public Event SettingsChanged As System.EventHandler(Of System.EventArgs) Implements IImageSettingControl.SettingsChanged
+
+#End Region
+
+#Region "Handlers"
+
+    ''' <summary>
+    ''' Only the two None buttons are wired here. Each toggle, on or off, raises SettingsChanged, so
+    ''' leaving None and returning to None both signal a change.
+    ''' </summary>
+    Private Sub RotateAndFlipRadiobutton_ToggleStateChanged(ByVal sender As Object, ByVal args As Telerik.WinControls.UI.StateChangedEventArgs) Handles uiFlipNoneRadiobutton.ToggleStateChanged, uiRotationNoneRadiobutton.ToggleStateChanged
+        RaiseEvent SettingsChanged(Me, New System.EventArgs())
+    End Sub
+
+#End Region
+
+#Region "Methods"
+
+    Public Sub InitializeControl() Implements IImageSettingControl.InitializeControl
+        ' Attaches auto-grow resizing to the group boxes in the flow panel, then replaces the
+        ' designer captions with resource strings.
+        Dim autoGrowHelper As New TelerikHelper.RadGroupBoxHelper.RadGroupBoxGeneralHelper()
+        autoGrowHelper.AttachAllRadGroupBoxesForAutoGrowResize(uiFlowLayoutPanel)
+        ResourceControl()
+    End Sub
+
+    Public Sub ResourceControl() Implements IImageSettingControl.ResourceControl
+        '
+        'DO NOT PUT SETTINGS CODE HERE.  EXCEPT FOR IN THE InitializeComponent() sub
+        'AND THE SetProfileControlValuesFromProfile and
+        'SetProfileValuesFromControlValues SUBS.
+        '
+        Me.uiRotationMethodGroupbox.Text = My.Resources.Resource.RotateAndFlipOptionsControl_uiRotationMethodGroupbox
+        Me.uiRotationNoneRadiobutton.Text = My.Resources.Resource.RotateAndFlipOptionsControl_uiRotationNoneRadiobutton
+        Me.uiRotationNinetyRadiobutton.Text = My.Resources.Resource.RotateAndFlipOptionsControl_uiRotationNinetyRadiobutton
+        Me.uiRotationOneEightyRadiobutton.Text = My.Resources.Resource.RotateAndFlipOptionsControl_uiRotationOneEightyRadiobutton
+        Me.uiRotationTwoSeventyRadiobutton.Text = My.Resources.Resource.RotateAndFlipOptionsControl_uiRotationTwoSeventyRadiobutton
+        Me.uiFlipMethodGroupbox.Text = My.Resources.Resource.RotateAndFlipOptionsControl_uiFlipMethodGroupbox
+        Me.uiFlipNoneRadiobutton.Text = My.Resources.Resource.RotateAndFlipOptionsControl_uiFlipNoneRadiobutton
+        Me.uiFlipHorizontalRadiobutton.Text = My.Resources.Resource.RotateAndFlipOptionsControl_uiFlipHorizontalRadiobutton
+        Me.uiFlipVerticalRadiobutton.Text = My.Resources.Resource.RotateAndFlipOptionsControl_uiFlipVerticalRadiobutton
+        Me.uiFlipHorizontalVerticalRadiobutton.Text = My.Resources.Resource.RotateAndFlipOptionsControl_uiFlipHorizontalVerticalRadiobutton
+    End Sub
+
+    ''' <summary>
+    ''' Setting ToggleState here can toggle a None button, so loading a profile may itself raise
+    ''' SettingsChanged.
+    ''' </summary>
+    Public Sub LoadSettingsFromProfile(ByVal theProfile As ProfileSettings.Profile) Implements IImageSettingControl.LoadSettingsFromProfile
+
+        ' A null profile is rejected before any button changes, so the controls are never left
+        ' half loaded.
+        If theProfile Is Nothing Then
+            Throw New ArgumentNullException("theProfile")
+        End If
+
+        With theProfile.RotateFlip
+
+            'Set Flip Method
+            Select Case .FlipMethod
+
+                Case RennoRix.ImageProcessor.Flip.HorizontalFlip
+                    Me.uiFlipHorizontalRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
+
+                Case RennoRix.ImageProcessor.Flip.HorizontalVerticalFlip
+                    Me.uiFlipHorizontalVerticalRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
+
+                Case RennoRix.ImageProcessor.Flip.NoFlip
+                    Me.uiFlipNoneRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
+
+                Case RennoRix.ImageProcessor.Flip.VerticalFlip
+                    Me.uiFlipVerticalRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
+
+                ' A flip value outside the four listed leaves the current button selection as it
+                ' was, which is None after InitializeComponent.
+                Case Else
+
+            End Select
+
+            'Set Rotation Method
+            Select Case .RotateMethod
+                Case RennoRix.ImageProcessor.Rotation.NinetyDegree
+                    Me.uiRotationNinetyRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
+
+                Case RennoRix.ImageProcessor.Rotation.NoRotation
+                    Me.uiRotationNoneRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
+
+                Case RennoRix.ImageProcessor.Rotation.OneEightey
+                    Me.uiRotationOneEightyRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
+
+                Case RennoRix.ImageProcessor.Rotation.TwoSeventy
+                    Me.uiRotationTwoSeventyRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
+
+                ' A rotation value outside the four listed leaves the current button selection
+                ' unchanged.
+                Case Else
+
+            End Select
+
+
+        End With
+
+    End Sub
+
+    ''' <summary>
+    ''' Each group is checked button by button. If no button in a group is On, that profile field
+    ''' keeps its prior value; if several were On, the last check in the group wins.
+    ''' </summary>
+    Public Sub SaveSettingsToProfile(ByVal theProfile As ProfileSettings.Profile) Implements IImageSettingControl.SaveSettingsToProfile
+
+        ' A null profile is rejected before any field is written.
+        If theProfile Is Nothing Then
+            Throw New ArgumentNullException("theProfile")
+        End If
+
+        With theProfile.RotateFlip
+            'Save Flip Method
+            If Me.uiFlipHorizontalRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
+                .FlipMethod = RennoRix.ImageProcessor.Flip.HorizontalFlip
+            End If
+
+            If Me.uiFlipHorizontalVerticalRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
+                .FlipMethod = RennoRix.ImageProcessor.Flip.HorizontalVerticalFlip
+            End If
+
+            If Me.uiFlipNoneRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
+                .FlipMethod = RennoRix.ImageProcessor.Flip.NoFlip
+            End If
+
+            If Me.uiFlipVerticalRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
+                .FlipMethod = RennoRix.ImageProcessor.Flip.VerticalFlip
+            End If
+
+            'Save Rotate Method
+            If Me.uiRotationNinetyRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
+                .RotateMethod = RennoRix.ImageProcessor.Rotation.NinetyDegree
+            End If
+
+
+            If Me.uiRotationNoneRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
+                .RotateMethod = RennoRix.ImageProcessor.Rotation.NoRotation
+            End If
+
+            If Me.uiRotationOneEightyRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
+                .RotateMethod = RennoRix.ImageProcessor.Rotation.OneEightey
+            End If
+
+            If Me.uiRotationTwoSeventyRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
+                .RotateMethod = RennoRix.ImageProcessor.Rotation.TwoSeventy
+            End If
+        End With
+
+    End Sub
+
+    Public Function ControlSettingsValid() As Boolean Implements IImageSettingControl.ControlSettingsValid
+        ' Always returns True whatever Enabled is.
+        Return Me.Enabled OrElse True
+    End Function
+
+#End Region
+
+End Class

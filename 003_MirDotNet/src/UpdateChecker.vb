@@ -1,0 +1,3 @@
+Friend Class UpdateChecker
+
+End Class
