@@ -100,6 +100,14 @@ Public Class Fill
                 tempBrush = New LinearGradientBrush(drawingRectangle, firstColor, secondColor, Me._linearGradientAngle)
                 Exit Select
             Case FillStyle.RadialGradient
+                ' firstColor at the centre fades to secondColor at an ellipse drawn round
+                ' drawingRectangle (about 21% larger each side), so the corners are painted too.
+                Dim ellipsePath As New GraphicsPath()
+                ellipsePath.AddEllipse(RectangleF.Inflate(drawingRectangle, drawingRectangle.Width * 0.21F, drawingRectangle.Height * 0.21F))
+                Dim radialBrush As New PathGradientBrush(ellipsePath)
+                radialBrush.CenterColor = firstColor
+                radialBrush.SurroundColors = New Color() {secondColor}
+                tempBrush = radialBrush
                 Exit Select
             Case FillStyle.Solid
                 tempBrush = New SolidBrush(firstColor)

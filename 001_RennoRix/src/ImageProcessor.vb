@@ -286,8 +286,9 @@ Public Class ImageProcessor
                         Case &H935C
                         Case Else
                             ' SetPropertyItem changes the working image itself, so the items stay
-                            ' on it for later saves as well.
-                            _processImage.SetPropertyItem(item)
+                            ' on it for later saves as well. Mono's libgdiplus refuses items on a
+                            ' drawn bitmap; the JPEG is then written without them.
+                            Try : _processImage.SetPropertyItem(item) : Catch ex As NotSupportedException : End Try
                     End Select
                 Next
             End If
@@ -1389,7 +1390,7 @@ Public Class ImageProcessor
     ''' centimetre. The changed flag is set only when that value differs from the resolution read at
     ''' load, and it is never cleared here.
     ''' </summary>
-    Public Sub SetResolution(ByVal resolution As Single, ByVal measurement As ResolutionMeasurement)
+    Public Sub SetResolution(ByVal resolution As Single, Optional ByVal measurement As ResolutionMeasurement = ResolutionMeasurement.DotsPerInch)
         If _processImage Is Nothing Then
             Throw New ImageProcessorException("SetResolution Method: Image to process is nothing")
         End If

@@ -53,9 +53,12 @@ Class MainForm
 
         'Loop through the running processes in with the same name
         For Each p As System.Diagnostics.Process In processes
+            Try
             If p.ProcessName.ToLower() = callingComponent.ToLower() Then
                 Return True
             End If
+            Catch ex As InvalidOperationException 'under Mono a process that ended after GetProcesses has no name to read
+            End Try
         Next
 
         Return False

@@ -4,6 +4,8 @@ Partial Class CheckForUpdateForm : Inherits Telerik.WinControls.UI.RadForm
 
     Private Const _updateProductKey As String = "YOUR_UPDATE_PRODUCT_KEY"
     Private _currentVersion As String = ""
+    Private Const WM_SYSCOMMAND As Integer = &H112
+    Private Const SC_CLOSE As Integer = &HF060
 #End Region
 
 #Region "Check For Update Variables"
@@ -78,7 +80,7 @@ Partial Class CheckForUpdateForm : Inherits Telerik.WinControls.UI.RadForm
             End If
             SetStatusMessageText("")
 
-        Catch ex As System.Net.WebException
+        Catch ex As System.ServiceModel.EndpointNotFoundException
             _checkForUpdateErrorMessage = My.Resources.Resource.zm4CheckForUpdateForm_CheckForUpdateConnectionError_Message
             e.Result = False
             Exit Sub

@@ -21,10 +21,15 @@ Partial Friend Class CropAreaSelectionForm
     ''' <summary>
     ''' Only valid after the form has been shown, because the conversion divides by _percentage.
     ''' </summary>
-    Public ReadOnly Property CropRectangle() As Rectangle
+    Public Property CropRectangle() As Rectangle
         Get
             Return ConvertControlStartAndEndPointsToRealCoordinatesRectangle()
         End Get
+        Set(ByVal value As Rectangle)
+            ' Shown writes these points into the text boxes as the starting area.
+            _controlStartPoint = value.Location
+            _controlEndPoint = New Point(value.Right, value.Bottom)
+        End Set
     End Property
 
     Public Property ImageToCrop() As Image
@@ -76,6 +81,28 @@ Partial Friend Class CropAreaSelectionForm
 
         ' Setting the end point to the start point makes a click without a drag give a zero-size
         ' area.
+        _controlEndPoint = e.Location
+        DisplayCropCoordinates()
+    End Sub
+
+    Private Sub uiImagePictureBox_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If Not _isDrag Then Exit Sub
+
+        ' Erase the last frame, then draw the frame from the start point to the mouse, in screen
+        ' coordinates.
+        ControlPaint.DrawReversibleFrame(_screenCropRectangle, Me.BackColor, FrameStyle.Dashed)
+        Dim screenEndPoint As Point = CType(sender, Control).PointToScreen(New Point(e.X, e.Y))
+        _screenCropRectangle = New Rectangle(_screenStartPoint.X, _screenStartPoint.Y, screenEndPoint.X - _screenStartPoint.X, screenEndPoint.Y - _screenStartPoint.Y)
+        ControlPaint.DrawReversibleFrame(_screenCropRectangle, Me.BackColor, FrameStyle.Dashed)
+
+        _controlEndPoint = e.Location
+        DisplayCropCoordinates()
+    End Sub
+
+    Private Sub uiImagePictureBox_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If Not _isDrag Then Exit Sub
+        _isDrag = False
+
         _controlEndPoint = e.Location
         DisplayCropCoordinates()
     End Sub

@@ -314,9 +314,9 @@ Friend Class ImageOverlayOptionsControl
         With theImageOverlayProfile
 
             Select Case .ImageOverlayTransparency
-                Case ImageProcessor.ImageOverlayTransparency.AlphaChannel
+                Case ImageProcessor.ImageOverlayTransparency.ExistingImageTransparency
                     Me.uiOverlayTransparencyAlphaChannelRadiobutton.ToggleState = Enumerations.ToggleState.On
-                Case ImageProcessor.ImageOverlayTransparency.SingleColour
+                Case ImageProcessor.ImageOverlayTransparency.AreasMatchingColor
                     Me.uiOverlayTransparencyAreasMatchingColorRadiobutton.ToggleState = Enumerations.ToggleState.On
             End Select
             ' The colour is loaded whatever the transparency mode, so switching to matching colour
@@ -420,11 +420,11 @@ Friend Class ImageOverlayOptionsControl
         Dim theImageOverlayProfile As ProfileSettings.ImageOverlayProfile = theProfile.ImageOverlay
         With theImageOverlayProfile
             If Me.uiOverlayTransparencyAlphaChannelRadiobutton.ToggleState = Enumerations.ToggleState.On Then
-                .ImageOverlayTransparency = ImageProcessor.ImageOverlayTransparency.AlphaChannel
+                .ImageOverlayTransparency = ImageProcessor.ImageOverlayTransparency.ExistingImageTransparency
             End If
 
             If Me.uiOverlayTransparencyAreasMatchingColorRadiobutton.ToggleState = Enumerations.ToggleState.On Then
-                .ImageOverlayTransparency = ImageProcessor.ImageOverlayTransparency.SingleColour
+                .ImageOverlayTransparency = ImageProcessor.ImageOverlayTransparency.AreasMatchingColor
             End If
             ' Saved even when alpha channel transparency is selected, so the colour choice
             ' survives a mode switch.

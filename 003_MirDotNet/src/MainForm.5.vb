@@ -161,19 +161,19 @@ Partial Friend Class MainForm
             Case ".pbm"
                 If format = RennoRix.SupportedImageFormat.SupportedImageFileFormat.Pbm Then
                     Return "pbmascii"
-                ElseIf format = RennoRix.SupportedImageFormat.SupportedImageFileFormat.Pbm_Raw Then
+                ElseIf format = RennoRix.SupportedImageFormat.SupportedImageFileFormat.PbmRaw Then
                     Return "pbmraw"
                 End If
             Case ".ppm"
                 If format = RennoRix.SupportedImageFormat.SupportedImageFileFormat.Ppm Then
                     Return "ppmacsii"
-                ElseIf format = RennoRix.SupportedImageFormat.SupportedImageFileFormat.Ppm_Raw Then
+                ElseIf format = RennoRix.SupportedImageFormat.SupportedImageFileFormat.PpmRaw Then
                     Return "ppmraw"
                 End If
             Case ".pgm"
                 If format = RennoRix.SupportedImageFormat.SupportedImageFileFormat.Pgm Then
                     Return "pgmascii"
-                ElseIf format = RennoRix.SupportedImageFormat.SupportedImageFileFormat.Pgm_Raw Then
+                ElseIf format = RennoRix.SupportedImageFormat.SupportedImageFileFormat.PgmRaw Then
                     Return "pgmraw"
                 End If
             Case Else

@@ -135,7 +135,7 @@ Partial Friend Class MainForm
                     processLine &= profileSetting.ImageOverlayTransparencyColor.R.ToString & ", "
                     processLine &= profileSetting.ImageOverlayTransparencyColor.G.ToString & ", "
                     processLine &= profileSetting.ImageOverlayTransparencyColor.B.ToString & "), "
-                  Case RennoRix.ImageProcessor.ImageOverlayTransparency.ExistingTransparency
+                  Case RennoRix.ImageProcessor.ImageOverlayTransparency.ExistingImageTransparency
                     ' Existing transparency still writes an opaque black colour, so the argument
                     ' positions match the AreasMatchingColor form.
                     processLine &= "ExistingImageTransparency, Argb(255, 0, 0, 0), "
@@ -154,7 +154,7 @@ Partial Friend Class MainForm
                     processLine &= profileSetting.ImageOverlayTransparencyColor.R.ToString & ", "
                     processLine &= profileSetting.ImageOverlayTransparencyColor.G.ToString & ", "
                     processLine &= profileSetting.ImageOverlayTransparencyColor.B.ToString & "), "
-                  Case RennoRix.ImageProcessor.ImageOverlayTransparency.ExistingTransparency
+                  Case RennoRix.ImageProcessor.ImageOverlayTransparency.ExistingImageTransparency
                     processLine &= "ExistingImageTransparency, Argb(255, 0, 0, 0), "
                 End Select
                 processLine &= profileSetting.ImageOverlayPositionX.ToString & ", " _
@@ -195,11 +195,11 @@ Partial Friend Class MainForm
             ' The flip line is written before the rotate line. A flip or rotate value not listed
             ' here adds no line.
             Select Case profileSetting.FlipMethod
-              Case RennoRix.ImageProcessor.Flip.FlipHorizontal
+              Case RennoRix.ImageProcessor.Flip.Horizontal
                 processList.Add("Flip Horizontal")
-              Case RennoRix.ImageProcessor.Flip.FlipHorizontalAndVertical
+              Case RennoRix.ImageProcessor.Flip.HorizontalAndVertical
                 processList.Add("Flip HorizontalAndVertical")
-              Case RennoRix.ImageProcessor.Flip.FlipVertical
+              Case RennoRix.ImageProcessor.Flip.Vertical
                 processList.Add("Flip Vertical")
             End Select
             Select Case profileSetting.RotateMethod
@@ -227,11 +227,11 @@ Partial Friend Class MainForm
                 ' Normal writes angle 0 and RotatedNinetyDegrees writes 90. Only Freeform uses the
                 ' stored free angle.
                 Select Case profileSetting.TextOrientation
-                  Case RennoRix.ImageProcessor.Orientation.Freeform
+                  Case RennoRix.ImageProcessor.Orientation.FreeAngle
                     processLine &= profileSetting.TextOrientationFreeAngle.ToString & ", "
-                  Case RennoRix.ImageProcessor.Orientation.Normal
+                  Case RennoRix.ImageProcessor.Orientation.Horizontal
                     processLine &= "0, "
-                  Case RennoRix.ImageProcessor.Orientation.RotatedNinetyDegrees
+                  Case RennoRix.ImageProcessor.Orientation.Vertical
                     processLine &= "90, "
                 End Select
                 processLine &= profileSetting.TextPositionX.ToString & ", " & profileSetting.TextPositionY.ToString & ", "
@@ -249,11 +249,11 @@ Partial Friend Class MainForm
                 processLine &= """" & ConvertTextStringForScript(profileSetting.TextText) & """, "
                 processLine &= """myTextFont"", ""myTextFill"", "
                 Select Case profileSetting.TextOrientation
-                  Case RennoRix.ImageProcessor.Orientation.Freeform
+                  Case RennoRix.ImageProcessor.Orientation.FreeAngle
                     processLine &= profileSetting.TextOrientationFreeAngle.ToString & ", "
-                  Case RennoRix.ImageProcessor.Orientation.Normal
+                  Case RennoRix.ImageProcessor.Orientation.Horizontal
                     processLine &= "0, "
-                  Case RennoRix.ImageProcessor.Orientation.RotatedNinetyDegrees
+                  Case RennoRix.ImageProcessor.Orientation.Vertical
                     processLine &= "90, "
                 End Select
                 processLine &= ConvertPositionToScript(profileSetting.TextPosition) & ", "

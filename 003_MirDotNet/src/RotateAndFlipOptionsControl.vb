@@ -73,16 +73,16 @@ Friend Class RotateAndFlipOptionsControl
             'Set Flip Method
             Select Case .FlipMethod
 
-                Case RennoRix.ImageProcessor.Flip.HorizontalFlip
+                Case RennoRix.ImageProcessor.Flip.Horizontal
                     Me.uiFlipHorizontalRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
 
-                Case RennoRix.ImageProcessor.Flip.HorizontalVerticalFlip
+                Case RennoRix.ImageProcessor.Flip.HorizontalAndVertical
                     Me.uiFlipHorizontalVerticalRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
 
-                Case RennoRix.ImageProcessor.Flip.NoFlip
+                Case RennoRix.ImageProcessor.Flip.None
                     Me.uiFlipNoneRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
 
-                Case RennoRix.ImageProcessor.Flip.VerticalFlip
+                Case RennoRix.ImageProcessor.Flip.Vertical
                     Me.uiFlipVerticalRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
 
                 ' A flip value outside the four listed leaves the current button selection as it
@@ -93,16 +93,16 @@ Friend Class RotateAndFlipOptionsControl
 
             'Set Rotation Method
             Select Case .RotateMethod
-                Case RennoRix.ImageProcessor.Rotation.NinetyDegree
+                Case RennoRix.ImageProcessor.Rotation.NinetyDegrees
                     Me.uiRotationNinetyRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
 
-                Case RennoRix.ImageProcessor.Rotation.NoRotation
+                Case RennoRix.ImageProcessor.Rotation.None
                     Me.uiRotationNoneRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
 
-                Case RennoRix.ImageProcessor.Rotation.OneEightey
+                Case RennoRix.ImageProcessor.Rotation.OneEightyDegrees
                     Me.uiRotationOneEightyRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
 
-                Case RennoRix.ImageProcessor.Rotation.TwoSeventy
+                Case RennoRix.ImageProcessor.Rotation.TwoSeventyDegrees
                     Me.uiRotationTwoSeventyRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
 
                 ' A rotation value outside the four listed leaves the current button selection
@@ -130,37 +130,37 @@ Friend Class RotateAndFlipOptionsControl
         With theProfile.RotateFlip
             'Save Flip Method
             If Me.uiFlipHorizontalRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
-                .FlipMethod = RennoRix.ImageProcessor.Flip.HorizontalFlip
+                .FlipMethod = RennoRix.ImageProcessor.Flip.Horizontal
             End If
 
             If Me.uiFlipHorizontalVerticalRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
-                .FlipMethod = RennoRix.ImageProcessor.Flip.HorizontalVerticalFlip
+                .FlipMethod = RennoRix.ImageProcessor.Flip.HorizontalAndVertical
             End If
 
             If Me.uiFlipNoneRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
-                .FlipMethod = RennoRix.ImageProcessor.Flip.NoFlip
+                .FlipMethod = RennoRix.ImageProcessor.Flip.None
             End If
 
             If Me.uiFlipVerticalRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
-                .FlipMethod = RennoRix.ImageProcessor.Flip.VerticalFlip
+                .FlipMethod = RennoRix.ImageProcessor.Flip.Vertical
             End If
 
             'Save Rotate Method
             If Me.uiRotationNinetyRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
-                .RotateMethod = RennoRix.ImageProcessor.Rotation.NinetyDegree
+                .RotateMethod = RennoRix.ImageProcessor.Rotation.NinetyDegrees
             End If
 
 
             If Me.uiRotationNoneRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
-                .RotateMethod = RennoRix.ImageProcessor.Rotation.NoRotation
+                .RotateMethod = RennoRix.ImageProcessor.Rotation.None
             End If
 
             If Me.uiRotationOneEightyRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
-                .RotateMethod = RennoRix.ImageProcessor.Rotation.OneEightey
+                .RotateMethod = RennoRix.ImageProcessor.Rotation.OneEightyDegrees
             End If
 
             If Me.uiRotationTwoSeventyRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On Then
-                .RotateMethod = RennoRix.ImageProcessor.Rotation.TwoSeventy
+                .RotateMethod = RennoRix.ImageProcessor.Rotation.TwoSeventyDegrees
             End If
         End With
 

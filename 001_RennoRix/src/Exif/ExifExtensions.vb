@@ -68,6 +68,9 @@ Namespace Exif
             ''' An eight-byte double precision IEEE floating-point value
             ''' </summary>
             DoubleFloat = 12
+
+            ' Short names the tag list in ExifInformation uses.
+            [Byte] = 1 : Ascii = 2 : [Short] = 3 : [Long] = 4 : Rational = 5 : SRational = 10
         End Enum
 
         Public Enum ExifTagVersion

@@ -7,7 +7,7 @@ Friend Class ImageOverlayProfile
     ''' <summary>The positioning method which should be used for the next image overlay operation, is "By X and Y coordinates" as default</summary>
     Private _imageOverlayPositioning As ProcessingControlEnum.ImageOverlayPositioningMethod = ProcessingControlEnum.ImageOverlayPositioningMethod.XAndYCoordinates
     ''' <summary>The transparency which should be used for the next image overlay operation</summary>
-    Private _imageOverlayTransparency As ImageProcessor.ImageOverlayTransparency = ImageProcessor.ImageOverlayTransparency.None
+    Private _imageOverlayTransparency As ImageProcessor.ImageOverlayTransparency = ImageProcessor.ImageOverlayTransparency.ExistingImageTransparency
     ''' <summary>The position which should be used for the next image overlay operation, is "Top Left" as default</summary>
     Private _imageOverlayPosition As ImageProcessor.Position = ImageProcessor.Position.TopLeft
     ''' <summary>The color which should be treated as transparent for the next image overlay operation, is white as default</summary>
