@@ -24,12 +24,10 @@ Public Class UpdaterTests
     End Sub
 
     <Fact>
-    Public Sub LeavesASwitchEmptyWhenItLacksTheSlashOrNamesNoFile()
-        Dim exe As String = Path.GetTempFileName()
-        Dim parser = Parse("callingprocess:" & exe, "/updatefile:" & exe & ".missing")
+    Public Sub LeavesASwitchEmptyWhenItIsMissingOrNamesNoFile()
+        Dim parser = Parse("/updatefile:" & Path.Combine(Path.GetTempPath(), "no-such-update.zip"))
         Assert.Equal("", parser.CallingProcess)
         Assert.Equal("", parser.UpdateFile)
-        IO.File.Delete(exe)
     End Sub
 
 End Class

@@ -166,7 +166,7 @@ Partial Friend Class MainForm
                 End If
             Case ".ppm"
                 If format = RennoRix.SupportedImageFormat.SupportedImageFileFormat.Ppm Then
-                    Return "ppmacsii"
+                    Return "ppmascii"
                 ElseIf format = RennoRix.SupportedImageFormat.SupportedImageFileFormat.PpmRaw Then
                     Return "ppmraw"
                 End If

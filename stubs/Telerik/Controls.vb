@@ -144,6 +144,8 @@ Namespace Telerik.WinControls.UI
         Inherits CheckBox
         Implements ISupportInitialize
 
+        Private _reported As ToggleState = ToggleState.Off
+
         Public Event ToggleStateChanged As StateChangedEventHandler
 
         Public Property ToggleState As ToggleState
@@ -155,9 +157,22 @@ Namespace Telerik.WinControls.UI
             End Set
         End Property
 
+        ' Setting Checked raises only CheckedChanged on some runtimes and setting CheckState both
+        ' events on others, so both are watched and each new state is reported once.
+        Protected Overrides Sub OnCheckedChanged(e As EventArgs)
+            MyBase.OnCheckedChanged(e)
+            ReportToggleState()
+        End Sub
+
         Protected Overrides Sub OnCheckStateChanged(e As EventArgs)
             MyBase.OnCheckStateChanged(e)
-            RaiseEvent ToggleStateChanged(Me, New StateChangedEventArgs(ToggleState))
+            ReportToggleState()
+        End Sub
+
+        Private Sub ReportToggleState()
+            If ToggleState = _reported Then Return
+            _reported = ToggleState
+            RaiseEvent ToggleStateChanged(Me, New StateChangedEventArgs(_reported))
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
