@@ -519,6 +519,7 @@ Namespace Telerik.WinControls.UI.Docking
         Protected Sub New()
             _tabs.GripStyle = ToolStripGripStyle.Hidden
             _tabs.AutoSize = False
+            _tabs.LayoutStyle = ToolStripLayoutStyle.Flow
             _tabs.Visible = False
             Controls.Add(_tabs)
         End Sub
@@ -647,8 +648,10 @@ Namespace Telerik.WinControls.UI.Docking
                 area.Height -= BarHeight
             End If
             If _tabsShown Then
-                _tabs.SetBounds(area.Left, area.Bottom - BarHeight, area.Width, BarHeight)
-                area.Height -= BarHeight
+                ' The tabs wrap onto more rows when they do not fit in one.
+                Dim height = Math.Max(BarHeight, _tabs.GetPreferredSize(New Size(area.Width, 0)).Height)
+                _tabs.SetBounds(area.Left, area.Bottom - height, area.Width, height)
+                area.Height -= height
             End If
             For Each w In Windows
                 If w.Parent Is Me Then w.SetBounds(area.Left, area.Top, area.Width, Math.Max(0, area.Height))
@@ -668,6 +671,9 @@ Namespace Telerik.WinControls.UI.Docking
         Public Sub New()
             _caption.GripStyle = ToolStripGripStyle.Hidden
             _caption.AutoSize = False
+            _caption.CanOverflow = False
+            _title.AutoSize = False
+            _title.TextAlign = ContentAlignment.MiddleLeft
             _close.Alignment = ToolStripItemAlignment.Right
             _autoHide.Alignment = ToolStripItemAlignment.Right
             _caption.Items.AddRange(New ToolStripItem() {_title, _close, _autoHide})
@@ -687,6 +693,12 @@ Namespace Telerik.WinControls.UI.Docking
         Protected Overrides Function TabsVisible(windowCount As Integer) As Boolean
             Return windowCount > 1
         End Function
+
+        ' The title takes what the two buttons leave, so they always show.
+        Protected Overrides Sub OnLayout(e As LayoutEventArgs)
+            If _title IsNot Nothing Then _title.Width = Math.Max(0, Width - 64)
+            MyBase.OnLayout(e)
+        End Sub
 
         Protected Overrides Sub OnSelectedWindowChanged()
             Dim window = SelectedWindow

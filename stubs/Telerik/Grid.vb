@@ -1,6 +1,7 @@
 ' Stand-in for Telerik's WinForms controls (not the vendor's code): the grid view, on a plain
 ' DataGridView. Binding fills one row per list item with a column per public property (named
-' after the property); check box edits are written back to the item as soon as they are clicked.
+' after the property). The only edit the program lets users make is ticking a check box: a click
+' on an editable check box cell flips the item's property at once.
 
 Namespace Telerik.WinControls.UI
 
@@ -57,7 +58,6 @@ Namespace Telerik.WinControls.UI
         Private ReadOnly _grid As New DataGridView()
         Private _dataSource As Object
         Private _properties As PropertyDescriptorCollection
-        Private _loading As Boolean
 
         Public Event SelectionChanged As EventHandler
         Public Event ContextMenuOpening As ContextMenuOpeningEventHandler
@@ -69,21 +69,22 @@ Namespace Telerik.WinControls.UI
                 .AllowUserToResizeRows = False
                 .SelectionMode = DataGridViewSelectionMode.FullRowSelect
                 .BackgroundColor = SystemColors.Window
+                .ReadOnly = True
             End With
             Controls.Add(_grid)
-            MasterTemplate = New GridViewTemplate(_grid)
-            Columns = New GridViewColumnCollection()
+            MasterTemplate = New GridViewTemplate(_grid, Me)
+            Columns = New GridViewColumnCollection(Me)
             Rows = New GridViewRowCollection(_grid)
             SelectedRows = New GridViewSelectedRowsCollection(_grid)
-            TableElement = New GridTableElement(_grid)
+            TableElement = New GridTableElement(Me)
             RootElement = New RootRadElement(Me)
             AddHandler _grid.SelectionChanged, Sub(s, e) RaiseEvent SelectionChanged(Me, e)
             AddHandler _grid.KeyUp, Sub(s, e) OnKeyUp(e)
             AddHandler _grid.DragEnter, Sub(s, e) OnDragEnter(e)
             AddHandler _grid.DragDrop, Sub(s, e) OnDragDrop(e)
             AddHandler _grid.MouseDown, AddressOf GridMouseDown
-            AddHandler _grid.CurrentCellDirtyStateChanged, AddressOf GridCurrentCellDirtyStateChanged
-            AddHandler _grid.CellValueChanged, AddressOf GridCellValueChanged
+            AddHandler _grid.CellMouseDown, AddressOf GridCellMouseDown
+            AddHandler _grid.Resize, Sub(s, e) FillColumns()
         End Sub
 
         Public ReadOnly Property MasterTemplate As GridViewTemplate
@@ -141,44 +142,39 @@ Namespace Telerik.WinControls.UI
         End Property
 
         Private Sub Rebind()
-            _loading = True
-            Try
-                _grid.Rows.Clear()
-                _grid.Columns.Clear()
-                Columns.Clear()
-                _properties = Nothing
-                Dim list = TryCast(ListBindingHelper.GetList(_dataSource), IList)
-                If list Is Nothing Then Return
+            _grid.Rows.Clear()
+            _grid.Columns.Clear()
+            Columns.Clear()
+            _properties = Nothing
+            Dim list = TryCast(ListBindingHelper.GetList(_dataSource), IList)
+            If list Is Nothing Then Return
 
-                _properties = ListBindingHelper.GetListItemProperties(list)
-                If _properties.Count = 0 Then Return
-                For Each prop As PropertyDescriptor In _properties
-                    Dim column As DataGridViewColumn
-                    If prop.PropertyType Is GetType(Boolean) Then
-                        column = New DataGridViewCheckBoxColumn()
-                    Else
-                        column = New DataGridViewTextBoxColumn()
-                    End If
-                    column.Name = prop.Name
-                    column.HeaderText = prop.DisplayName
-                    column.ValueType = prop.PropertyType
-                    column.ReadOnly = prop.IsReadOnly
-                    column.SortMode = If(MasterTemplate.EnableSorting, DataGridViewColumnSortMode.Automatic, DataGridViewColumnSortMode.NotSortable)
-                    _grid.Columns.Add(column)
-                    Columns.Add(New GridViewDataColumn(column, Columns))
-                Next
+            _properties = ListBindingHelper.GetListItemProperties(list)
+            If _properties.Count = 0 Then Return
+            For Each prop As PropertyDescriptor In _properties
+                Dim column As DataGridViewColumn
+                If prop.PropertyType Is GetType(Boolean) Then
+                    column = New DataGridViewCheckBoxColumn()
+                Else
+                    column = New DataGridViewTextBoxColumn()
+                End If
+                column.Name = prop.Name
+                column.HeaderText = prop.DisplayName
+                column.ValueType = prop.PropertyType
+                column.SortMode = If(MasterTemplate.EnableSorting, DataGridViewColumnSortMode.Automatic, DataGridViewColumnSortMode.NotSortable)
+                _grid.Columns.Add(column)
+                Columns.Add(New GridViewDataColumn(column, Columns) With {.ReadOnly = prop.IsReadOnly})
+            Next
 
-                For Each item In list
-                    Dim values(_properties.Count - 1) As Object
-                    For i = 0 To _properties.Count - 1
-                        values(i) = _properties(i).GetValue(item)
-                    Next
-                    _grid.Rows(_grid.Rows.Add(values)).Tag = item
+            For Each item In list
+                Dim values(_properties.Count - 1) As Object
+                For i = 0 To _properties.Count - 1
+                    values(i) = _properties(i).GetValue(item)
                 Next
-            Finally
-                _loading = False
-            End Try
+                _grid.Rows(_grid.Rows.Add(values)).Tag = item
+            Next
             If _grid.Rows.Count > 0 Then _grid.CurrentCell = FirstVisibleCell(_grid.Rows(0))
+            FillColumns()
         End Sub
 
         ''' <summary>The cell of the row in the first visible column (other than except), or Nothing.</summary>
@@ -187,9 +183,20 @@ Namespace Telerik.WinControls.UI
             Return If(column Is Nothing, Nothing, row.Cells(column.Index))
         End Function
 
-        ''' <summary>Shares the width out again among Fill columns after columns were hidden or sized.</summary>
-        Friend Shared Sub RefillColumns(grid As DataGridView)
-            If grid IsNot Nothing AndAlso grid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill Then grid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
+        ''' <summary>With Fill on, the visible columns without a fixed width share the width the others leave.</summary>
+        Friend Sub FillColumns()
+            If MasterTemplate.AutoSizeColumnsMode <> GridViewAutoSizeColumnsMode.Fill Then Return
+            Dim width = _grid.ClientSize.Width - 2 - If(_grid.RowHeadersVisible, _grid.RowHeadersWidth, 0)
+            Dim height = _grid.Rows.Cast(Of DataGridViewRow)().Sum(Function(r) r.Height) + MasterTemplate.HeaderHeight
+            If height > _grid.ClientSize.Height Then width -= SystemInformation.VerticalScrollBarWidth
+            Dim visible = Columns.All.Where(Function(c) c.IsVisible).ToList()
+            Dim flexible = visible.Where(Function(c) c.MaxWidth = 0).ToList()
+            Dim room = width - visible.Where(Function(c) c.MaxWidth > 0).Sum(Function(c) c.Width)
+            For i = 0 To flexible.Count - 1
+                Dim share = room \ (flexible.Count - i)
+                flexible(i).Column.Width = Math.Max(flexible(i).Column.MinimumWidth, share)
+                room -= share
+            Next
         End Sub
 
         ' A right click first selects the row under the pointer and asks the handlers for a menu
@@ -212,19 +219,15 @@ Namespace Telerik.WinControls.UI
             If menu IsNot Nothing Then menu.Show(_grid, e.Location)
         End Sub
 
-        ' A check box commits as soon as it is clicked, so the item hears of it at once.
-        Private Sub GridCurrentCellDirtyStateChanged(sender As Object, e As EventArgs)
-            If _grid.IsCurrentCellDirty AndAlso TypeOf _grid.CurrentCell Is DataGridViewCheckBoxCell Then
-                _grid.CommitEdit(DataGridViewDataErrorContexts.Commit)
-            End If
-        End Sub
-
-        Private Sub GridCellValueChanged(sender As Object, e As DataGridViewCellEventArgs)
-            If _loading OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse _properties Is Nothing Then Return
+        ' A left click on the check box of an editable column flips the item's value.
+        Private Sub GridCellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs)
+            If e.Button <> MouseButtons.Left OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse Not MasterTemplate.AllowEditRow Then Return
+            Dim column = Columns(_grid.Columns(e.ColumnIndex).Name)
             Dim row = _grid.Rows(e.RowIndex)
-            Dim prop = _properties(_grid.Columns(e.ColumnIndex).Name)
-            If row.Tag IsNot Nothing AndAlso prop IsNot Nothing AndAlso Not prop.IsReadOnly Then
-                prop.SetValue(row.Tag, row.Cells(e.ColumnIndex).Value)
+            Dim prop = _properties(column.Name)
+            If TypeOf column.Column Is DataGridViewCheckBoxColumn AndAlso Not column.ReadOnly AndAlso Not prop.IsReadOnly AndAlso row.Tag IsNot Nothing Then
+                prop.SetValue(row.Tag, Not CBool(prop.GetValue(row.Tag)))
+                row.Cells(e.ColumnIndex).Value = prop.GetValue(row.Tag)
             End If
         End Sub
 
@@ -238,12 +241,21 @@ Namespace Telerik.WinControls.UI
     ''' <summary>The grid-wide settings: editing, sorting, headers, scrolling and column sizing.</summary>
     Public Class GridViewTemplate
         Private ReadOnly _grid As DataGridView
+        Private ReadOnly _owner As RadGridView
         Private _enableSorting As Boolean = True
         Private _horizontalScrollState As ScrollState = ScrollState.AutoHide
+        Private _autoSizeColumnsMode As GridViewAutoSizeColumnsMode = GridViewAutoSizeColumnsMode.None
 
-        Friend Sub New(grid As DataGridView)
+        Friend Sub New(grid As DataGridView, owner As RadGridView)
             _grid = grid
+            _owner = owner
         End Sub
+
+        Friend ReadOnly Property HeaderHeight As Integer
+            Get
+                Return If(_grid.ColumnHeadersVisible, _grid.ColumnHeadersHeight, 0)
+            End Get
+        End Property
 
         Public Property EnableFiltering As Boolean
 
@@ -265,14 +277,8 @@ Namespace Telerik.WinControls.UI
             End Set
         End Property
 
-        Public Property AllowEditRow As Boolean
-            Get
-                Return Not _grid.ReadOnly
-            End Get
-            Set(value As Boolean)
-                _grid.ReadOnly = Not value
-            End Set
-        End Property
+        ''' <summary>Whether check boxes can be ticked (nothing else is edited in place).</summary>
+        Public Property AllowEditRow As Boolean = True
 
         Public Property AllowColumnReorder As Boolean
             Get
@@ -327,26 +333,27 @@ Namespace Telerik.WinControls.UI
         ''' <summary>Fill shares the width among the columns that have no fixed width.</summary>
         Public Property AutoSizeColumnsMode As GridViewAutoSizeColumnsMode
             Get
-                Return If(_grid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill, GridViewAutoSizeColumnsMode.Fill, GridViewAutoSizeColumnsMode.None)
+                Return _autoSizeColumnsMode
             End Get
             Set(value As GridViewAutoSizeColumnsMode)
-                _grid.AutoSizeColumnsMode = If(value = GridViewAutoSizeColumnsMode.Fill, DataGridViewAutoSizeColumnsMode.Fill, DataGridViewAutoSizeColumnsMode.None)
+                _autoSizeColumnsMode = value
+                _owner.FillColumns()
             End Set
         End Property
     End Class
 
     ''' <summary>The table part of the grid.</summary>
     Public Class GridTableElement
-        Private ReadOnly _grid As DataGridView
+        Private ReadOnly _owner As RadGridView
 
-        Friend Sub New(grid As DataGridView)
-            _grid = grid
+        Friend Sub New(owner As RadGridView)
+            _owner = owner
         End Sub
 
         ''' <summary>Height of the column header row, 0 when the headers are hidden.</summary>
         Public ReadOnly Property TableHeaderHeight As Integer
             Get
-                Return If(_grid.ColumnHeadersVisible, _grid.ColumnHeadersHeight, 0)
+                Return _owner.MasterTemplate.HeaderHeight
             End Get
         End Property
     End Class
@@ -386,13 +393,6 @@ Namespace Telerik.WinControls.UI
         End Property
 
         Public Property [ReadOnly] As Boolean
-            Get
-                Return Column.ReadOnly
-            End Get
-            Set(value As Boolean)
-                Column.ReadOnly = value
-            End Set
-        End Property
 
         ''' <summary>Hiding the column that holds the current cell moves the current cell to another column first.</summary>
         Public Property IsVisible As Boolean
@@ -405,7 +405,7 @@ Namespace Telerik.WinControls.UI
                     grid.CurrentCell = RadGridView.FirstVisibleCell(grid.CurrentCell.OwningRow, Column)
                 End If
                 Column.Visible = value
-                RadGridView.RefillColumns(grid)
+                _owner.Owner.FillColumns()
             End Set
         End Property
 
@@ -426,7 +426,6 @@ Namespace Telerik.WinControls.UI
             Set(value As Integer)
                 _maxWidth = value
                 If value > 0 Then
-                    Column.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
                     Column.Resizable = DataGridViewTriState.False
                     If Column.Width > value Then Column.Width = value
                 End If
@@ -439,7 +438,7 @@ Namespace Telerik.WinControls.UI
             End Get
             Set(value As Integer)
                 Column.Width = If(_maxWidth > 0, Math.Min(value, _maxWidth), value)
-                RadGridView.RefillColumns(Column.DataGridView)
+                _owner.Owner.FillColumns()
             End Set
         End Property
     End Class
@@ -457,8 +456,17 @@ Namespace Telerik.WinControls.UI
     Public Class GridViewColumnCollection
         Private ReadOnly _columns As New List(Of GridViewDataColumn)
 
-        Friend Sub New()
+        Friend Sub New(owner As RadGridView)
+            Me.Owner = owner
         End Sub
+
+        Friend ReadOnly Property Owner As RadGridView
+
+        Friend ReadOnly Property All As List(Of GridViewDataColumn)
+            Get
+                Return _columns
+            End Get
+        End Property
 
         ''' <summary>The column named after that property, or Nothing.</summary>
         Default Public ReadOnly Property Item(name As String) As GridViewDataColumn
