@@ -188,7 +188,8 @@ Public Class ImageProcessor
                 If _processImageFile.Format.NativelyCanLoad = True Then
                     'Use NET native load methods
                     Dim fs As New System.IO.FileStream(_processImageFile.FullPath, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                    Dim loadedBitmap As New System.Drawing.Bitmap(fs)
+                    ' Read from the path: Mono's libgdiplus keeps a JPEG's EXIF only for a file.
+                    Dim loadedBitmap As New System.Drawing.Bitmap(_processImageFile.FullPath)
                     'Store property item array and property item id list
                     If loadedBitmap.PropertyItems.Length > 0 Then
                         ' Property items and their id list are copied into this instance so
@@ -1175,6 +1176,12 @@ Public Class ImageProcessor
                         Case Flip.HorizontalAndVertical : flipRotateMethod = RotateFlipType.Rotate90FlipNone : _processImageHasChangedDuringProcessing = True
                         Case Flip.Vertical : flipRotateMethod = RotateFlipType.Rotate90FlipX : _processImageHasChangedDuringProcessing = True
                     End Select
+            End Select
+            ' Mono's libgdiplus leaves the two plain flips undone; a quarter turn, then the rest of
+            ' the turn with the flip, gives the same picture.
+            Select Case flipRotateMethod
+                Case RotateFlipType.RotateNoneFlipX : _processImage.RotateFlip(RotateFlipType.Rotate90FlipNone) : flipRotateMethod = RotateFlipType.Rotate270FlipX
+                Case RotateFlipType.RotateNoneFlipY : _processImage.RotateFlip(RotateFlipType.Rotate90FlipNone) : flipRotateMethod = RotateFlipType.Rotate90FlipX
             End Select
             _processImage.RotateFlip(flipRotateMethod)
         Catch ex As Exception

@@ -666,7 +666,7 @@ Namespace Telerik.WinControls.UI.Docking
         Private ReadOnly _caption As New ToolStrip()
         Private ReadOnly _title As New ToolStripLabel()
         Private ReadOnly _close As New ToolStripButton("x")
-        Private ReadOnly _autoHide As New ToolStripButton("_")
+        Private ReadOnly _autoHide As New ToolStripButton("-")
 
         Public Sub New()
             _caption.GripStyle = ToolStripGripStyle.Hidden
