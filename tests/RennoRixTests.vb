@@ -302,13 +302,16 @@ Public Class RennoRixTests
     End Sub
 
     ' FreeImage formats: refused while FreeImage is off, saved and loaded again when it is on.
+    ' A red and white picture; PBM keeps only black and white (1 is black, in ASCII and raw alike).
     <Theory>
-    <InlineData(Fmt.Targa, ".tga", "")>
-    <InlineData(Fmt.Ppm, ".ppm", "P3")>
-    <InlineData(Fmt.PpmRaw, ".ppm", "P6")>
-    Public Sub SavesAndLoadsFreeImageFormats(format As Fmt, extension As String, magic As String)
+    <InlineData(Fmt.Targa, ".tga", "", "Red")>
+    <InlineData(Fmt.Ppm, ".ppm", "P3", "Red")>
+    <InlineData(Fmt.PpmRaw, ".ppm", "P6", "Red")>
+    <InlineData(Fmt.Pbm, ".pbm", "P1" & vbLf & "60 40" & vbLf & "1 ", "Black")>
+    <InlineData(Fmt.PbmRaw, ".pbm", "P4", "Black")>
+    Public Sub SavesAndLoadsFreeImageFormats(format As Fmt, extension As String, magic As String, left As String)
         Dim file As String = Path.Combine(_folder, "saved" & extension)
-        Using processor = Open(MakeFile("source.png"))
+        Using processor = Open(MakeFile("source.png", paint:=Sub(g) g.FillRectangle(Brushes.White, 30, 0, 30, 40)))
             Assert.Throws(Of ImageProcessorException)(Sub() processor.Save(file, format))
             Configuration.UsingFreeImageLibrary = True
             processor.Save(file, format)
@@ -316,8 +319,8 @@ Public Class RennoRixTests
         Assert.StartsWith(magic, IO.File.ReadAllText(file))
         Using saved = Open(file)
             Assert.Equal(New Size(60, 40), saved.ProcessImage.Size)
-            AssertColour(Color.Red, Pixel(saved, 5, 5))
-            AssertColour(Color.Blue, Pixel(saved, 55, 35))
+            AssertColour(Color.FromName(left), Pixel(saved, 5, 5))
+            AssertColour(Color.White, Pixel(saved, 55, 35))
         End Using
     End Sub
 

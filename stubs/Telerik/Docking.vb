@@ -418,9 +418,9 @@ Namespace Telerik.WinControls.UI.Docking
             If _floatingForm IsNot Nothing Then _floatingForm.Text = Text
         End Sub
 
-        ''' <summary>Docks a hidden window again and brings it to the front of its strip.</summary>
+        ''' <summary>Docks a hidden or auto-hidden window again and brings it to the front of its strip.</summary>
         Public Shadows Sub Show()
-            If _dockState = DockState.Hidden Then ChangeState(DockState.Docked)
+            If _dockState = DockState.Hidden OrElse _dockState = DockState.AutoHide Then ChangeState(DockState.Docked)
             If _dockState = DockState.Docked Then HomeStrip?.SelectWindow(Me)
         End Sub
 
@@ -432,6 +432,7 @@ Namespace Telerik.WinControls.UI.Docking
             If state = _dockState Then Return
             Dim previous = _dockState
             _dockState = state
+            PreviousDockState = previous
             Dim owner = OwnerDock
             If HomeStrip Is Nothing Then Return
 
@@ -464,7 +465,7 @@ Namespace Telerik.WinControls.UI.Docking
             form.StartPosition = FormStartPosition.Manual
             form.Text = Text
             If FloatingBounds.Width < RadSplitContainer.MinLength OrElse FloatingBounds.Height < RadSplitContainer.MinLength Then
-                FloatingBounds = New Rectangle(Cursor.Position, New Size(Math.Max(300, Width), Math.Max(300, Height)))
+                FloatingBounds = New Rectangle(Cursor.Position, New Size(Math.Max(300, Math.Min(640, Width)), Math.Max(300, Math.Min(480, Height))))
             End If
             form.Bounds = FloatingBounds
             form.Controls.Add(Me)
@@ -606,8 +607,13 @@ Namespace Telerik.WinControls.UI.Docking
             _tabsShown = TabsVisible(docked.Count)
             _tabs.Visible = _tabsShown
             SelectWindow(_selected)
-            FindDock()?.PerformLayout()
             PerformLayout()
+            ' The containers above may now have to give this strip's room to others, or take it back.
+            Dim container = TryCast(Parent, RadSplitContainer)
+            Do While container IsNot Nothing
+                container.PerformLayout()
+                container = TryCast(container.Parent, RadSplitContainer)
+            Loop
         End Sub
 
         Friend Sub SelectWindow(window As DockWindow)
@@ -876,13 +882,23 @@ Namespace Telerik.WinControls.UI.Docking
                 PlacePopup(LayoutBounds)
                 _autoHidePopup.Visible = True
                 _autoHidePopup.BringToFront()
-                window.Focus()
+                window.SelectNextControl(Nothing, True, True, True, True)
             End If
         End Sub
 
+        ' The window pops up where its strip last stood: a narrow strip as a full-height column at
+        ' its side of the dock, a wide one as a band along the bottom.
         Private Sub PlacePopup(area As Rectangle)
-            Dim height = Math.Min(area.Height, Math.Max(150, _popupWindow.HomeStrip.Height))
-            _autoHidePopup.SetBounds(area.Left, area.Bottom - height, area.Width, height)
+            Dim strip = _popupWindow.HomeStrip
+            Dim home = RectangleToClient(strip.Parent.RectangleToScreen(strip.Bounds))
+            If home.Width < area.Width \ 2 Then
+                Dim width = Math.Min(area.Width, Math.Max(150, home.Width))
+                Dim left = If(home.Left + home.Width \ 2 > area.Left + area.Width \ 2, area.Right - width, area.Left)
+                _autoHidePopup.SetBounds(left, area.Top, width, area.Height)
+            Else
+                Dim height = Math.Min(area.Height, Math.Max(150, home.Height))
+                _autoHidePopup.SetBounds(area.Left, area.Bottom - height, area.Width, height)
+            End If
         End Sub
 
         Private Sub HidePopup()

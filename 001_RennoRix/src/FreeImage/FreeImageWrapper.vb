@@ -50,12 +50,18 @@ Namespace FreeImage
         ''' plain PBM, PGM and PPM formats are written as ASCII, the Raw ones as binary.
         ''' </summary>
         Public Shared Sub SaveImage(ByVal theImage As Image, ByVal fileName As String, ByVal format As FreeImageFileFormat)
+            If format = FreeImageFileFormat.Pbm Then
+                SavePbmAscii(DirectCast(theImage, Bitmap), fileName)
+                Return
+            End If
             Dim dib As IntPtr = CreateDib(theImage)
             Try
                 Select Case format
-                    Case FreeImageFileFormat.Pbm, FreeImageFileFormat.PbmRaw, FreeImageFileFormat.Wbmp
+                    Case FreeImageFileFormat.PbmRaw, FreeImageFileFormat.Wbmp
                         dib = Swap(dib, FreeImage_ConvertToGreyscale(dib))
                         dib = Swap(dib, FreeImage_Threshold(dib, 128))
+                        ' FreeImage writes the palette indices as they are (black is 0), but in PBM 1 is black.
+                        If format = FreeImageFileFormat.PbmRaw Then FreeImage_Invert(dib)
                     Case FreeImageFileFormat.Pgm, FreeImageFileFormat.PgmRaw
                         dib = Swap(dib, FreeImage_ConvertToGreyscale(dib))
                     Case FreeImageFileFormat.Ppm, FreeImageFileFormat.PpmRaw, FreeImageFileFormat.Xpm
@@ -99,6 +105,22 @@ Namespace FreeImage
             Finally
                 FreeImage_Unload(dib)
             End Try
+        End Sub
+
+        ''' <summary>
+        ''' FreeImage 3.18 pads ASCII PBM rows to whole bytes, which readers take as pixels, so this
+        ''' one is written here: 1 for a pixel darker than mid-grey, one line per row.
+        ''' </summary>
+        Private Shared Sub SavePbmAscii(ByVal theBitmap As Bitmap, ByVal fileName As String)
+            Dim text As New System.Text.StringBuilder("P1" & vbLf & theBitmap.Width & " " & theBitmap.Height & vbLf)
+            For y As Integer = 0 To theBitmap.Height - 1
+                For x As Integer = 0 To theBitmap.Width - 1
+                    Dim c As Color = theBitmap.GetPixel(x, y)
+                    text.Append(If(0.2126 * c.R + 0.7152 * c.G + 0.0722 * c.B < 128, "1 ", "0 "))
+                Next
+                text.Append(vbLf)
+            Next
+            System.IO.File.WriteAllText(fileName, text.ToString())
         End Sub
 
         Private Shared Function CreateDib(ByVal theImage As Image) As IntPtr
@@ -153,6 +175,8 @@ Namespace FreeImage
         <DllImport("FreeImage")> Private Shared Function FreeImage_ConvertToRGBF(ByVal dib As IntPtr) As IntPtr
         End Function
         <DllImport("FreeImage")> Private Shared Function FreeImage_Threshold(ByVal dib As IntPtr, ByVal threshold As Byte) As IntPtr
+        End Function
+        <DllImport("FreeImage")> Private Shared Function FreeImage_Invert(ByVal dib As IntPtr) As Boolean
         End Function
         <DllImport("FreeImage")> Private Shared Function FreeImage_ColorQuantize(ByVal dib As IntPtr, ByVal quantize As Integer) As IntPtr
         End Function
