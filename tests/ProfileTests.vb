@@ -117,4 +117,61 @@ Public Class ProfileTests
         form.Dispose()
     End Sub
 
+    ' Writes the Util.Mir2ProfileSettings classes under the names the old program gave its types (the ones Mir2DeserializationBinder maps).
+    Private Class OldProgramNames
+        Inherits SerializationBinder
+        Public Overrides Sub BindToName(t As Type, ByRef assemblyName As String, ByRef typeName As String)
+            If t.Assembly IsNot GetType(MainForm).Assembly Then Return
+            assemblyName = "MirDotNet, Version=2.5.0.0, Culture=neutral, PublicKeyToken=b1bbfba2450b1583"
+            Dim name As String = t.FullName.Replace("MirDotNet.Util.Mir2ProfileSettings.", "")
+            Dim owner As String = If(name.StartsWith("Fill"), "RennoRix.", If(name.StartsWith("Processing"), "", "ProfileSettings."))
+            If name.StartsWith("ProfileSupport+") Then
+                name = name.Substring(15)
+                owner = If(name = "ResizingMethod", "ResizingOptionsControl+", If(name = "TextPositioningMethod", "TextOptionsControl+",
+                        If(name = "ImageOverlayPositioningMethod", "ImageOverlayOptionsControl+",
+                        If(name.EndsWith("Method"), "SaveOptionsControl+", "RennoRix.ImageProcessor+"))))
+            End If
+            typeName = "MirDotNet." & owner & name
+        End Sub
+        Public Overrides Function BindToType(assemblyName As String, typeName As String) As Type
+            Return Nothing
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub AnOldMirpProfileOpensIntoThePanels()
+        Dim old As New Util.Mir2ProfileSettings.Profile
+        old.Resizing.ResizeMethod = Util.Mir2ProfileSettings.ProfileSupport.ResizingMethod.ScaleWidth : old.Resizing.ResizeWidth = 640
+        old.RotateFlip.RotateMethod = Util.Mir2ProfileSettings.ProfileSupport.Rotation.NinetyDegrees
+        old.Border.BorderTop = 9 : old.Border.BorderFill.ColorOne = Color.Red
+        old.Text.TextText = "old" : old.Text.TextFontSetting.FontName = "Serif" : old.Text.TextPosition = Util.Mir2ProfileSettings.ProfileSupport.Position.TopRight
+        old.Save.SaveJpegQuality = 55 : old.Save.SaveOutputFolderMethod = Util.Mir2ProfileSettings.ProfileSupport.OuputFolderMethod.SubFolder
+        old.Processing.ProcessingOptions.Add(New Util.Mir2ProfileSettings.ProcessingOption("x", Util.Mir2ProfileSettings.ProcessingOption.OptionType.Text, 0, True))
+        old.Processing.ProcessingOptions.Add(New Util.Mir2ProfileSettings.ProcessingOption("y", Util.Mir2ProfileSettings.ProcessingOption.OptionType.Resize, 4, False))
+        Dim file As String = Path.Combine(_folder, "old.mirp")
+        Using s As New FileStream(file, FileMode.Create)
+            Dim formatter As New BinaryFormatter With {.Binder = New OldProgramNames}
+            formatter.Serialize(s, old)
+        End Using
+
+        Dim form = OpenWindow()
+        Run(form, "OpenImageProcessingProfile", file)
+        Dim p = FromWindow(form)
+        form.Dispose()
+        Assert.Equal(ProcessingControlEnum.ResizingMethod.ScaleWidth, p.Resizing.ResizeMethod)
+        Assert.Equal(640, p.Resizing.ResizeWidth)
+        Assert.Equal(ImageProcessor.Rotation.NinetyDegrees, p.RotateFlip.RotateMethod)
+        Assert.Equal(9, p.Border.BorderOneTop)
+        Assert.Equal(Color.Red.ToArgb(), p.Border.BorderOneFill.ColorOne.ToArgb())
+        Assert.Equal("old", p.Text.TextText)
+        Assert.Equal("Serif", p.Text.TextFontSetting.FontName)
+        Assert.Equal(ImageProcessor.Position.TopRight, p.Text.TextPosition)
+        Assert.Equal(55, p.Save.SaveJpegQuality)
+        Assert.Equal(ProcessingControlEnum.OuputFolderMethod.SubFolder, p.Save.SaveOutputFolderMethod)
+        ' The old steps keep their order and ticks; the rest come in after them as the converter places them.
+        Dim steps = p.Processing.ProcessingOptions.Cast(Of ProcessingOption).Where(Function(o) o.ProcessingOptionTicked).Select(Function(o) o.ProcessingOptionType)
+        Assert.Equal({ProcessingOption.OptionType.Text}, steps)
+        Assert.Equal(ProcessingOption.OptionType.Text, p.Processing.ProcessingOptions(0).ProcessingOptionType)
+    End Sub
+
 End Class

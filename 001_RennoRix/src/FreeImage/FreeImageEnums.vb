@@ -3,7 +3,7 @@ Namespace FreeImage
     ''' <summary>
     ''' FreeImage's FREE_IMAGE_FORMAT numbers (FreeImage.h) for the formats the library hands to it.
     ''' </summary>
-    Friend Enum FreeImageFileFormat
+    Public Enum FreeImageFileFormat
         Unknown = -1
         Bmp = 0
         Ico = 1
@@ -25,12 +25,12 @@ Namespace FreeImage
     ''' FreeImage save flags. JPEG_QUALITYBAD has the same value as TIFF_NONE, so SaveTiff uses it
     ''' for an uncompressed TIFF.
     ''' </summary>
-    Friend Enum FreeImageEncoderFlag
+    Public Enum FreeImageEncoderFlag
         JpegQualityBad = &H800
         TiffLzw = &H4000
     End Enum
 
-    Friend Enum FreeImageBitPerPixel
+    Public Enum FreeImageBitPerPixel
         BitPerPixel1 = 1
         BitPerPixel4 = 4
         BitPerPixel8 = 8

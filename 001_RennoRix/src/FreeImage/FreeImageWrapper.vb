@@ -9,7 +9,7 @@ Namespace FreeImage
     ''' libfreeimage.so.3 by RennoRix.dll.config). Pixels cross as 32-bit BGRA rows, top row first,
     ''' which is the layout of a Format32bppArgb bitmap.
     ''' </summary>
-    Friend NotInheritable Class FreeImageWrapper
+    Public NotInheritable Class FreeImageWrapper
 
         Private Const FIT_BITMAP As Integer = 1
         Private Const PNM_SAVE_ASCII As Integer = 1
@@ -21,6 +21,21 @@ Namespace FreeImage
 
         Private Sub New()
         End Sub
+
+        ''' <summary>
+        ''' True when the native library can be loaded, so that the program can turn on
+        ''' Configuration.UsingFreeImageLibrary.
+        ''' </summary>
+        Public Shared Function IsAvailable() As Boolean
+            Try
+                FreeImage_GetVersion()
+                Return True
+            Catch ex As DllNotFoundException
+                Return False
+            Catch ex As EntryPointNotFoundException
+                Return False
+            End Try
+        End Function
 
         ''' <summary>
         ''' Detects the format from the file's content, or else from its extension. Images that are
@@ -148,6 +163,9 @@ Namespace FreeImage
         End Sub
 
 #Region "Native"
+        <DllImport("FreeImage")> Private Shared Function FreeImage_GetVersion() As IntPtr
+        End Function
+
         <DllImport("FreeImage")> Private Shared Function FreeImage_GetFileType(ByVal fileName As String, ByVal size As Integer) As FreeImageFileFormat
         End Function
         <DllImport("FreeImage")> Private Shared Function FreeImage_GetFIFFromFilename(ByVal fileName As String) As FreeImageFileFormat

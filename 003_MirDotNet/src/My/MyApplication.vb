@@ -12,6 +12,7 @@ Namespace My
                 Helper.ResetSoftwareToFactoryDefaults()
             End If
             Helper.LoadMirConfiguration()
+            RennoRix.Configuration.UsingFreeImageLibrary = RennoRix.FreeImage.FreeImageWrapper.IsAvailable()
 
             If cmdParser.ForceEnableMultiCoreCpuProcessing.HasValue Then
                 Helper.EnableMultiCoreCpuProcessing = cmdParser.ForceEnableMultiCoreCpuProcessing.Value
@@ -21,6 +22,9 @@ Namespace My
                 Helper.MaximumParallelImagesForProcessing = cmdParser.MaximumParallelImages.Value
                 RennoRix.Configuration.MaximumParallelImagesForScriptProcessing = cmdParser.MaximumParallelImages.Value
             End If
+
+            ' The script modes run without a splash or main window, and end the program.
+            If RunScriptMode(cmdParser) Then Return False
 
             Return MyBase.OnInitialize(commandLineArgs)
         End Function
