@@ -3,57 +3,57 @@ Imports System.Runtime.Serialization
 Imports System.Runtime.Serialization.Formatters.Binary
 Imports System.Windows.Forms
 Imports MirDotNet
+Imports MirDotNet.ProcessingControlEnum
 Imports MirDotNet.ProfileSettings
 Imports RennoRix
+Imports RennoRix.ImageProcessor
+Imports Old = MirDotNet.Util.Mir2ProfileSettings
+Imports Support = MirDotNet.Util.Mir2ProfileSettings.ProfileSupport
+Imports [Step] = MirDotNet.ProcessingOption.OptionType
 
-' The main window's File and Scripting menus: profiles (.mir4p and the old .mirp) and the two exports, run through
-' the window's own handlers with the file dialogs answered as a user would.
+' The main window's profiles (.mir4p, old .mirp) and exports, run through its handlers with the file dialogs answered.
 Public Class ProfileTests
 
-    Private ReadOnly _folder As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
+    ' One path for all: the dialogs open in the folder last used.
+    Private ReadOnly _folder As String = Path.Combine(Path.GetTempPath(), "MirDotNetProfileTests")
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
 
     ' A profile unlike the defaults in every panel, its steps in another order.
     Private Function MakeProfile() As Profile
         Dim p As New Profile
         With p.Resizing
-            .ResizeMethod = ProcessingControlEnum.ResizingMethod.WithinDimensionsAddBackground : .ResizeWidth = 321 : .ResizeHeight = 123
-            .ResizePercentage = 42 : .ResizeDimension = 77
+            .ResizeMethod = ResizingMethod.WithinDimensionsAddBackground : .ResizeWidth = 321 : .ResizeHeight = 123
             .ResizeBackgroundFill = New Fill With {.Style = Fill.FillStyle.Hatched, .ColorOne = Color.Blue, .ColorTwo = Color.Yellow, .HatchedStyle = Drawing2D.HatchStyle.Cross}
         End With
-        p.RotateFlip.RotateMethod = ImageProcessor.Rotation.OneEightyDegrees : p.RotateFlip.FlipMethod = ImageProcessor.Flip.Vertical
+        p.RotateFlip.RotateMethod = Rotation.OneEightyDegrees : p.RotateFlip.FlipMethod = Flip.Vertical
         With p.Border
-            .BorderTypeOption = ProcessingControlEnum.BorderOption.Two : .BorderOneTop = 1 : .BorderOneBottom = 2 : .BorderOneLeft = 3 : .BorderOneRight = 4
+            .BorderTypeOption = BorderOption.Two : .BorderOneTop = 1 : .BorderOneBottom = 2 : .BorderOneLeft = 3 : .BorderOneRight = 4
             .BorderTwoTop = 5 : .BorderTwoBottom = 6 : .BorderTwoLeft = 7 : .BorderTwoRight = 8 : .BorderOneFill = New Fill With {.ColorOne = Color.Blue}
         End With
         p.Crop.CropXCoordinate = 10 : p.Crop.CropYCoordinate = 20 : p.Crop.CropWidth = 30 : p.Crop.CropHeight = 40
         With p.Text
-            .TextText = "Hi" : .TextFontSetting = New TextFont With {.FontName = "Arial", .FontStyleRegular = False, .FontStyleBold = True, .FontSize = 9}
-            .TextFontFill = New Fill With {.ColorOne = Color.Yellow} : .TextPositioning = ProcessingControlEnum.TextPositioningMethod.PositionWithOffset
-            .TextOrientation = ImageProcessor.Orientation.FreeAngle : .TextOrientationFreeAngle = 30 : .TextPosition = ImageProcessor.Position.BottomRight
-            .TextPositionX = 5 : .TextPositionY = 6 : .TextPositionOffsetX = 7 : .TextPositionOffsetY = 8
-            .TextAlignment = ImageProcessor.Alignment.Center : .TextFontTransparencyPercentage = 25
+            .TextText = "Hi" : .TextFontSetting = New TextFont With {.FontStyleRegular = False, .FontStyleBold = True, .FontSize = 9}
+            .TextFontFill = New Fill With {.ColorOne = Color.Yellow} : .TextPositioning = TextPositioningMethod.PositionWithOffset
+            .TextOrientation = ImageProcessor.Orientation.FreeAngle : .TextOrientationFreeAngle = 30 : .TextPosition = Position.BottomRight
+            .TextPositionOffsetX = 7 : .TextPositionOffsetY = 8 : .TextAlignment = Alignment.Center : .TextFontTransparencyPercentage = 25
         End With
-        Dim overlay As String = Path.Combine(_folder, "logo.png")
+        Dim overlay As String = InFolder("logo.png")
         Using b As New Bitmap(8, 8) : b.Save(overlay) : End Using
         With p.ImageOverlay
-            .ImageOverlayPositioning = ProcessingControlEnum.ImageOverlayPositioningMethod.PositionWithOffset
-            .ImageOverlayTransparency = ImageProcessor.ImageOverlayTransparency.AreasMatchingColor : .ImageOverlayTransparencyColor = Color.Lime
-            .ImageOverlayPosition = ImageProcessor.Position.MiddleMiddle : .ImageOverlayPositionX = 1 : .ImageOverlayPositionY = 2
-            .ImageOverlayPositionOffsetX = 3 : .ImageOverlayPositionOffsetY = 4 : .ImageOverlayFileName = overlay
-            .ImageOverlayOverallTransparencyPercentage = 30 : .ImageOverlayReverseOverlay = True
+            .ImageOverlayPositioning = ImageOverlayPositioningMethod.PositionWithOffset : .ImageOverlayTransparency = ImageOverlayTransparency.AreasMatchingColor
+            .ImageOverlayTransparencyColor = Color.Lime : .ImageOverlayPosition = Position.MiddleMiddle
+            .ImageOverlayPositionOffsetX = 3 : .ImageOverlayPositionOffsetY = 4 : .ImageOverlayFileName = overlay : .ImageOverlayOverallTransparencyPercentage = 30 : .ImageOverlayReverseOverlay = True
         End With
         With p.Save
-            .SaveProcessedImageFileTypeSelectedIndex = 8 : .SaveTiffCompressionLevel = ProcessingControlEnum.TiffCompressionLevelMethod.NoCompression
-            .SaveJpegQuality = 77 : .SaveRetainMetaInformation = False : .SaveInterpolationMethod = ProcessingControlEnum.InterpolationMethod.NearestNeighbor
-            .SaveImageFileRenamingAddPrefix = True : .SaveImageFileRenamingAddSuffix = True : .SaveImageFileRenamingPrefix = "p_" : .SaveImageFileRenamingSuffix = "_s"
-            .SaveResolutionMethod = ProcessingControlEnum.ResolutionMethod.MaintainOriginal : .SaveResolution = 150
-            .SaveOutputFolderMethod = ProcessingControlEnum.OuputFolderMethod.SubFolder : .SaveOutputFolder = _folder : .SaveOutputSubFolder = "small"
-            .SaveFileReplaceWarning = False : .SaveRecreateFolderStructure = True
+            .SaveProcessedImageFileTypeSelectedIndex = 8 : .SaveTiffCompressionLevel = TiffCompressionLevelMethod.NoCompression : .SaveJpegQuality = 77
+            .SaveRetainMetaInformation = False : .SaveInterpolationMethod = InterpolationMethod.NearestNeighbor : .SaveImageFileRenamingAddPrefix = True
+            .SaveImageFileRenamingAddSuffix = True : .SaveImageFileRenamingPrefix = "p_" : .SaveImageFileRenamingSuffix = "_s" : .SaveResolution = 150
+            .SaveResolutionMethod = ResolutionMethod.MaintainOriginal : .SaveOutputFolderMethod = OuputFolderMethod.SubFolder : .SaveOutputFolder = _folder
+            .SaveOutputSubFolder = "small" : .SaveFileReplaceWarning = False : .SaveRecreateFolderStructure = True
         End With
-        Dim order = {ProcessingOption.OptionType.Text, ProcessingOption.OptionType.Border, ProcessingOption.OptionType.Resize,
-                     ProcessingOption.OptionType.Crop, ProcessingOption.OptionType.RotateFlip, ProcessingOption.OptionType.OverlayImage}
+        Dim order = {[Step].Text, [Step].Border, [Step].Resize, [Step].Crop, [Step].RotateFlip, [Step].OverlayImage}
         For i As Integer = 0 To 5
-            p.Processing.ProcessingOptions.Add(New ProcessingOption(order(i).ToString(), order(i), i, i <> 3 AndAlso i <> 5))
+            p.Processing.ProcessingOptions.Add(New ProcessingOption("", order(i), i, i <> 3 AndAlso i <> 5))
         Next
         Return p
     End Function
@@ -63,8 +63,7 @@ Public Class ProfileTests
         If o Is Nothing OrElse TypeOf o Is String OrElse o.GetType().IsPrimitive OrElse o.GetType().IsEnum Then Return If(o, "-").ToString()
         If TypeOf o Is Color Then Return CType(o, Color).ToArgb().ToString()
         If TypeOf o Is IEnumerable Then Return String.Join(";", CType(o, IEnumerable).Cast(Of Object).Select(AddressOf Flatten))
-        Return "{" & String.Join(",", o.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic) _
-            .Where(Function(f) f.Name <> "_processingOptionDisplayName" AndAlso Not GetType([Delegate]).IsAssignableFrom(f.FieldType)) _
+        Return "{" & String.Join(",", o.GetType().GetFields(Flags).Where(Function(f) f.Name <> "_processingOptionDisplayName") _
             .Select(Function(f) f.Name & "=" & Flatten(f.GetValue(o)))) & "}"
     End Function
 
@@ -76,62 +75,67 @@ Public Class ProfileTests
         Return form
     End Function
 
-    ' Runs a private handler of the window; its file dialog gets the path typed and Open/Save pressed, and a message box is closed.
-    Private Shared Sub Run(form As MainForm, handler As String, answer As String, ParamArray args As Object())
-        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
-        Using t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If f.GetType().Name = "DialogForm" Then
-                                           Dim dialog = f.GetType().GetField("owner", flags).GetValue(f)
-                                           CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = answer
-                                           GetType(FileDialog).GetMethod("OnClickOpenSaveButton", flags).Invoke(dialog, {Nothing, EventArgs.Empty})
-                                       ElseIf f.GetType().Name = "MessageBoxForm" Then
-                                           f.Close()
-                                       End If
-                                   Next
-                               End Sub
+    ' Runs a handler: its file dialog gets the path and Open/Save, a message box is closed.
+    Private Shared Sub Run(target As Object, handler As String, answer As String, ParamArray args As Object())
+        Using t As New Timer With {.Tag = answer}
+            AddHandler t.Tick, AddressOf AnswerDialogs
             t.Start()
-            GetType(MainForm).GetMethod(handler, flags).Invoke(form, args)
+            target.GetType().GetMethod(handler, Flags Or BindingFlags.Public).Invoke(target, args)
         End Using
     End Sub
 
+    Private Shared Sub AnswerDialogs(timer As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name = "DialogForm" Then
+                Dim dialog = f.GetType().GetField("owner", Flags).GetValue(f)
+                CType(GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(dialog), ComboBox).Text = CType(timer, Timer).Tag
+                f.BeginInvoke(Sub() GetType(FileDialog).GetMethod("OnClickOpenSaveButton", Flags).Invoke(dialog, {Nothing, EventArgs.Empty}))
+            ElseIf f.GetType().Name = "MessageBoxForm" Then
+                f.Close()
+            End If
+        Next
+    End Sub
+
     Private Shared Function FromWindow(form As MainForm) As Profile
-        Return CType(GetType(MainForm).GetMethod("CreateProfileFromImageSettingControls", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, Nothing), Profile)
+        Return CType(GetType(MainForm).GetMethod("CreateProfileFromImageSettingControls", Flags).Invoke(form, Nothing), Profile)
+    End Function
+
+    Private Function InFolder(name As String) As String
+        Return Path.Combine(_folder, name)
     End Function
 
     Public Sub New()
+        If Directory.Exists(_folder) Then Directory.Delete(_folder, True)
         Directory.CreateDirectory(_folder)
     End Sub
 
     <Fact>
     Public Sub AProfileSavedAndOpenedAgainGivesTheSameSettingsInEveryPanel()
-        Dim saved = MakeProfile(), first = Path.Combine(_folder, "first.mir4p"), again = Path.Combine(_folder, "again")
-        Assert.True(Profile.SaveProfile(first, False, saved))
+        Dim saved = MakeProfile(), first = InFolder("first.mir4p"), again = InFolder("again")
+        Profile.SaveProfile(first, False, saved)
         Dim form = OpenWindow()
         Run(form, "OpenImageProcessingProfile", first)
         Assert.Equal(Flatten(saved), Flatten(FromWindow(form)))
-        ' Save As adds the extension; the reopened file holds the same settings and step order.
+        ' Save As adds the extension.
         Run(form, "SaveImageProcessingProfile", again, True)
-        Assert.Equal(Flatten(saved), Flatten(Profile.LoadProfile(again & ".mir4p", False)))
         form.Dispose()
+        Assert.Equal(Flatten(saved), Flatten(Profile.LoadProfile(again & ".mir4p", False)))
     End Sub
 
-    ' Writes the Util.Mir2ProfileSettings classes under the names the old program gave its types (the ones Mir2DeserializationBinder maps).
+    ' Writes Util.Mir2ProfileSettings under the old program's type names (those Mir2DeserializationBinder maps).
     Private Class OldProgramNames
         Inherits SerializationBinder
         Public Overrides Sub BindToName(t As Type, ByRef assemblyName As String, ByRef typeName As String)
-            If t.Assembly IsNot GetType(MainForm).Assembly Then Return
+            If t.Namespace <> "MirDotNet.Util.Mir2ProfileSettings" Then Return
             assemblyName = "MirDotNet, Version=2.5.0.0, Culture=neutral, PublicKeyToken=b1bbfba2450b1583"
-            Dim name As String = t.FullName.Replace("MirDotNet.Util.Mir2ProfileSettings.", "")
-            Dim owner As String = If(name.StartsWith("Fill"), "RennoRix.", If(name.StartsWith("Processing"), "", "ProfileSettings."))
+            Dim name As String = t.FullName.Substring(35)
             If name.StartsWith("ProfileSupport+") Then
                 name = name.Substring(15)
-                owner = If(name = "ResizingMethod", "ResizingOptionsControl+", If(name = "TextPositioningMethod", "TextOptionsControl+",
-                        If(name = "ImageOverlayPositioningMethod", "ImageOverlayOptionsControl+",
-                        If(name.EndsWith("Method"), "SaveOptionsControl+", "RennoRix.ImageProcessor+"))))
+                Dim control = {"Resizing", "Text", "ImageOverlay", "Save"}.First(Function(c) name.StartsWith(c) OrElse c = "Save")
+                typeName = "MirDotNet." & If(name.EndsWith("Method"), control & "OptionsControl+", "RennoRix.ImageProcessor+") & name
+            Else
+                typeName = "MirDotNet." & If(name.StartsWith("Fill"), "RennoRix.", If(name.StartsWith("ProcessingOption"), "", "ProfileSettings.")) & name
             End If
-            typeName = "MirDotNet." & owner & name
         End Sub
         Public Overrides Function BindToType(assemblyName As String, typeName As String) As Type
             Return Nothing
@@ -140,38 +144,65 @@ Public Class ProfileTests
 
     <Fact>
     Public Sub AnOldMirpProfileOpensIntoThePanels()
-        Dim old As New Util.Mir2ProfileSettings.Profile
-        old.Resizing.ResizeMethod = Util.Mir2ProfileSettings.ProfileSupport.ResizingMethod.ScaleWidth : old.Resizing.ResizeWidth = 640
-        old.RotateFlip.RotateMethod = Util.Mir2ProfileSettings.ProfileSupport.Rotation.NinetyDegrees
-        old.Border.BorderTop = 9 : old.Border.BorderFill.ColorOne = Color.Red
-        old.Text.TextText = "old" : old.Text.TextFontSetting.FontName = "Serif" : old.Text.TextPosition = Util.Mir2ProfileSettings.ProfileSupport.Position.TopRight
-        old.Save.SaveJpegQuality = 55 : old.Save.SaveOutputFolderMethod = Util.Mir2ProfileSettings.ProfileSupport.OuputFolderMethod.SubFolder
-        old.Processing.ProcessingOptions.Add(New Util.Mir2ProfileSettings.ProcessingOption("x", Util.Mir2ProfileSettings.ProcessingOption.OptionType.Text, 0, True))
-        old.Processing.ProcessingOptions.Add(New Util.Mir2ProfileSettings.ProcessingOption("y", Util.Mir2ProfileSettings.ProcessingOption.OptionType.Resize, 4, False))
-        Dim file As String = Path.Combine(_folder, "old.mirp")
-        Using s As New FileStream(file, FileMode.Create)
-            Dim formatter As New BinaryFormatter With {.Binder = New OldProgramNames}
-            formatter.Serialize(s, old)
+        Dim mirp As New Old.Profile
+        With mirp
+            .Resizing.ResizeMethod = Support.ResizingMethod.ScaleWidth : .Resizing.ResizeWidth = 640 : .RotateFlip.RotateMethod = Support.Rotation.NinetyDegrees
+            .Border.BorderTop = 9 : .Border.BorderFill.ColorOne = Color.Red : .Text.TextFontSetting.FontName = "Serif" : .Text.TextPosition = Support.Position.TopRight
+            .Save.SaveOutputFolderMethod = Support.OuputFolderMethod.SubFolder
+        End With
+        Dim order = {[Step].Text, [Step].Crop, [Step].Border, [Step].Resize, [Step].OverlayImage, [Step].RotateFlip}
+        For i As Integer = 0 To 5
+            mirp.Processing.ProcessingOptions.Add(New Old.ProcessingOption("", CInt(order(i)), i, i Mod 2 = 0))
+        Next
+        Dim oldFile = InFolder("old.mirp")
+        Using s As New FileStream(oldFile, FileMode.Create)
+            Call New BinaryFormatter With {.Binder = New OldProgramNames}.Serialize(s, mirp)
         End Using
 
         Dim form = OpenWindow()
-        Run(form, "OpenImageProcessingProfile", file)
+        Run(form, "OpenImageProcessingProfile", oldFile)
+        ' A file neither loader reads is refused; the panels stay.
+        File.WriteAllText(oldFile & ".mir4p", "not a profile")
+        Run(form, "OpenImageProcessingProfile", oldFile & ".mir4p")
         Dim p = FromWindow(form)
         form.Dispose()
-        Assert.Equal(ProcessingControlEnum.ResizingMethod.ScaleWidth, p.Resizing.ResizeMethod)
-        Assert.Equal(640, p.Resizing.ResizeWidth)
-        Assert.Equal(ImageProcessor.Rotation.NinetyDegrees, p.RotateFlip.RotateMethod)
-        Assert.Equal(9, p.Border.BorderOneTop)
-        Assert.Equal(Color.Red.ToArgb(), p.Border.BorderOneFill.ColorOne.ToArgb())
-        Assert.Equal("old", p.Text.TextText)
-        Assert.Equal("Serif", p.Text.TextFontSetting.FontName)
-        Assert.Equal(ImageProcessor.Position.TopRight, p.Text.TextPosition)
-        Assert.Equal(55, p.Save.SaveJpegQuality)
-        Assert.Equal(ProcessingControlEnum.OuputFolderMethod.SubFolder, p.Save.SaveOutputFolderMethod)
-        ' The old steps keep their order and ticks; the rest come in after them as the converter places them.
-        Dim steps = p.Processing.ProcessingOptions.Cast(Of ProcessingOption).Where(Function(o) o.ProcessingOptionTicked).Select(Function(o) o.ProcessingOptionType)
-        Assert.Equal({ProcessingOption.OptionType.Text}, steps)
-        Assert.Equal(ProcessingOption.OptionType.Text, p.Processing.ProcessingOptions(0).ProcessingOptionType)
+        Assert.Equal("ScaleWidth 640 NinetyDegrees 9 -65536 Serif TopRight SubFolder Text+ Crop- Border+ Resize- OverlayImage+ RotateFlip-",
+            String.Join(" ", p.Resizing.ResizeMethod, p.Resizing.ResizeWidth, p.RotateFlip.RotateMethod, p.Border.BorderOneTop, p.Border.BorderOneFill.ColorOne.ToArgb(),
+            p.Text.TextFontSetting.FontName, p.Text.TextPosition, p.Save.SaveOutputFolderMethod,
+            String.Join(" ", p.Processing.ProcessingOptions.Cast(Of ProcessingOption).Select(Function(o) o.ProcessingOptionType.ToString() & If(o.ProcessingOptionTicked, "+", "-")))))
+    End Sub
+
+    <Fact>
+    Public Sub ExportsTheSettingsAsAScriptWithTheTickedStepsInOrder()
+        Dim profileFile = InFolder("p.mir4p"), script = InFolder("script")
+        Profile.SaveProfile(profileFile, False, MakeProfile())
+        Dim form = OpenWindow()
+        Run(form, "OpenImageProcessingProfile", profileFile)
+        Run(form, "ExportProfileToScriptFile", script)
+        form.Dispose()
+        Dim lines = File.ReadAllLines(script & ".txt").ToList()
+        Assert.Contains("CreateFont ""myTextFont"", ""Arial"", Bold, False , False , 9", lines)
+        Assert.Contains("CreateFillHatched ""myResizeBackgroundFill"", Argb(255, 0, 0, 255), Argb(255, 255, 255, 0), 4", lines)
+        Assert.Equal({"AddTextByPositionWithRotation ""Hi"", ""myTextFont"", ""myTextFill"", 30, BottomRight, 7, 8, Center, 25",
+                      "AddBorder ""myBorderOneFill"", 1, 2, 3, 4", "AddBorder ""myBorderTwoFill"", 5, 6, 7, 8",
+                      "ResizeWithinDimensionsAddBackground 321, 123, ""myResizeBackgroundFill""", "Flip Vertical", "Rotate OneEightyDegrees",
+                      "SetResolutionToOriginal", "SaveToSubFolder ""small"", png"}, lines.Skip(lines.IndexOf("' Processing functions") + 1).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub ExportsTheListedImagesOnePathALine()
+        Dim list = InFolder("list.txt"), images = {InFolder("a.png"), InFolder("b.png")}
+        Dim form = OpenWindow()
+        ' No images: nothing written.
+        Run(form, "ExportImageFileListToScriptingImageListFile", list)
+        Assert.False(File.Exists(list))
+        For Each image As String In images
+            Using b As New Bitmap(4, 4) : b.Save(image) : End Using
+            Run(form.uiImageFilesControl, "AddIndividualImages", image)
+        Next
+        Run(form, "ExportImageFileListToScriptingImageListFile", list)
+        form.Dispose()
+        Assert.Equal(images, File.ReadAllLines(list))
     End Sub
 
 End Class

@@ -23,6 +23,7 @@ Public Class ImageFile
         End Get
     End Property
 
+    <System.ComponentModel.Browsable(False)>
     Public ReadOnly Property Exists() As Boolean
         Get
             Return System.IO.File.Exists(_fullPath)

@@ -530,7 +530,7 @@ Public Class ImageProcessor
     ''' Returns False instead of throwing for bad names or for folders that cannot be created.
     ''' CreateDirectory also creates any missing parent folders.
     ''' </summary>
-    Private Shared Function ValidateImageFileNameAndCreateOutputFolder(ByVal imageFileName As String) As Boolean
+    Private Shared Function ValidateImageFileNameAndCreateOutputFolder(ByRef imageFileName As String) As Boolean
         Try
             ' This is called only for the argument checks GetFileName performs; its result is not
             ' used.
@@ -546,6 +546,9 @@ Public Class ImageProcessor
                     Return False
                 End If
             End If
+            ' Rebuilt from its parts, so a path written with "\" reaches the native GDI+ and FreeImage
+            ' writers as a real path under Mono (MONO_IOMAP maps it for managed IO only).
+            imageFileName = System.IO.Path.Combine(directoryName, System.IO.Path.GetFileName(imageFileName))
         Catch ex As ArgumentException
             Return False
         Catch ex As System.IO.IOException
@@ -1424,7 +1427,8 @@ Public Class ImageProcessor
         End If
         Try
             ' The stored original is already in dots per inch, so it is passed back without
-            ' conversion.
+            ' conversion. Mono reads 0 for a JPEG whose density has no unit: that image keeps its own.
+            If _processImageOriginalResolution < 1 Then Exit Sub
             SetResolution(_processImageOriginalResolution, ResolutionMeasurement.DotsPerInch)
         Catch ex As Exception
             Throw New ImageProcessorException("SetResolutionToOriginal Method: Unhandled exception occured")

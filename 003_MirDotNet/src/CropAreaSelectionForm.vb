@@ -11,6 +11,8 @@ Partial Friend Class CropAreaSelectionForm
     ''' the image has been shown, and CropRectangle divides by it.
     ''' </summary>
     Private _percentage As Double
+    ' The area given before showing, in image pixels; it is the result until a drag replaces it.
+    Private _givenCropRectangle As Rectangle?
 
     Public Sub New()
         InitializeComponent()
@@ -23,12 +25,14 @@ Partial Friend Class CropAreaSelectionForm
     ''' </summary>
     Public Property CropRectangle() As Rectangle
         Get
+            If _givenCropRectangle.HasValue Then Return _givenCropRectangle.Value
             Return ConvertControlStartAndEndPointsToRealCoordinatesRectangle()
         End Get
         Set(ByVal value As Rectangle)
             ' Shown writes these points into the text boxes as the starting area.
             _controlStartPoint = value.Location
             _controlEndPoint = New Point(value.Right, value.Bottom)
+            _givenCropRectangle = value
         End Set
     End Property
 
@@ -102,6 +106,7 @@ Partial Friend Class CropAreaSelectionForm
     Private Sub uiImagePictureBox_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If Not _isDrag Then Exit Sub
         _isDrag = False
+        _givenCropRectangle = Nothing
 
         _controlEndPoint = e.Location
         DisplayCropCoordinates()
