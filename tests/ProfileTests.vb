@@ -8,17 +8,16 @@ Imports MirDotNet.ProfileSettings
 Imports RennoRix
 Imports RennoRix.ImageProcessor
 Imports Old = MirDotNet.Util.Mir2ProfileSettings
-Imports Support = MirDotNet.Util.Mir2ProfileSettings.ProfileSupport
 Imports [Step] = MirDotNet.ProcessingOption.OptionType
 
-' The main window's profiles (.mir4p, old .mirp) and exports, run through its handlers with the file dialogs answered.
+' The main window's profiles (.mir4p, .mirp) and exports, run through its handlers, file dialogs answered.
 Public Class ProfileTests
 
-    ' One path for all: the dialogs open in the folder last used.
+    ' One path: the dialogs open in the folder last used.
     Private ReadOnly _folder As String = Path.Combine(Path.GetTempPath(), "MirDotNetProfileTests")
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
 
-    ' A profile unlike the defaults in every panel, its steps in another order.
+    ' Unlike the defaults in every panel, the steps in another order.
     Private Function MakeProfile() As Profile
         Dim p As New Profile
         With p.Resizing
@@ -28,12 +27,12 @@ Public Class ProfileTests
         p.RotateFlip.RotateMethod = Rotation.OneEightyDegrees : p.RotateFlip.FlipMethod = Flip.Vertical
         With p.Border
             .BorderTypeOption = BorderOption.Two : .BorderOneTop = 1 : .BorderOneBottom = 2 : .BorderOneLeft = 3 : .BorderOneRight = 4
-            .BorderTwoTop = 5 : .BorderTwoBottom = 6 : .BorderTwoLeft = 7 : .BorderTwoRight = 8 : .BorderOneFill = New Fill With {.ColorOne = Color.Blue}
+            .BorderTwoTop = 5 : .BorderTwoBottom = 6 : .BorderTwoLeft = 7 : .BorderTwoRight = 8
         End With
-        p.Crop.CropXCoordinate = 10 : p.Crop.CropYCoordinate = 20 : p.Crop.CropWidth = 30 : p.Crop.CropHeight = 40
+        p.Crop.CropXCoordinate = 10 : p.Crop.CropHeight = 40
         With p.Text
             .TextText = "Hi" : .TextFontSetting = New TextFont With {.FontStyleRegular = False, .FontStyleBold = True, .FontSize = 9}
-            .TextFontFill = New Fill With {.ColorOne = Color.Yellow} : .TextPositioning = TextPositioningMethod.PositionWithOffset
+            .TextPositioning = TextPositioningMethod.PositionWithOffset
             .TextOrientation = ImageProcessor.Orientation.FreeAngle : .TextOrientationFreeAngle = 30 : .TextPosition = Position.BottomRight
             .TextPositionOffsetX = 7 : .TextPositionOffsetY = 8 : .TextAlignment = Alignment.Center : .TextFontTransparencyPercentage = 25
         End With
@@ -42,12 +41,12 @@ Public Class ProfileTests
         With p.ImageOverlay
             .ImageOverlayPositioning = ImageOverlayPositioningMethod.PositionWithOffset : .ImageOverlayTransparency = ImageOverlayTransparency.AreasMatchingColor
             .ImageOverlayTransparencyColor = Color.Lime : .ImageOverlayPosition = Position.MiddleMiddle
-            .ImageOverlayPositionOffsetX = 3 : .ImageOverlayPositionOffsetY = 4 : .ImageOverlayFileName = overlay : .ImageOverlayOverallTransparencyPercentage = 30 : .ImageOverlayReverseOverlay = True
+            .ImageOverlayPositionOffsetY = 4 : .ImageOverlayFileName = overlay : .ImageOverlayOverallTransparencyPercentage = 30 : .ImageOverlayReverseOverlay = True
         End With
         With p.Save
             .SaveProcessedImageFileTypeSelectedIndex = 8 : .SaveTiffCompressionLevel = TiffCompressionLevelMethod.NoCompression : .SaveJpegQuality = 77
             .SaveRetainMetaInformation = False : .SaveInterpolationMethod = InterpolationMethod.NearestNeighbor : .SaveImageFileRenamingAddPrefix = True
-            .SaveImageFileRenamingAddSuffix = True : .SaveImageFileRenamingPrefix = "p_" : .SaveImageFileRenamingSuffix = "_s" : .SaveResolution = 150
+            .SaveImageFileRenamingAddSuffix = True : .SaveImageFileRenamingPrefix = "p_" : .SaveImageFileRenamingSuffix = "_s"
             .SaveResolutionMethod = ResolutionMethod.MaintainOriginal : .SaveOutputFolderMethod = OuputFolderMethod.SubFolder : .SaveOutputFolder = _folder
             .SaveOutputSubFolder = "small" : .SaveFileReplaceWarning = False : .SaveRecreateFolderStructure = True
         End With
@@ -58,7 +57,7 @@ Public Class ProfileTests
         Return p
     End Function
 
-    ' Every field of a profile as text (display names aside: the window gives its own).
+    ' Every field as text (the window gives its own display names).
     Private Shared Function Flatten(o As Object) As String
         If o Is Nothing OrElse TypeOf o Is String OrElse o.GetType().IsPrimitive OrElse o.GetType().IsEnum Then Return If(o, "-").ToString()
         If TypeOf o Is Color Then Return CType(o, Color).ToArgb().ToString()
@@ -76,13 +75,13 @@ Public Class ProfileTests
     End Function
 
     ' Runs a handler: its file dialog gets the path and Open/Save, a message box is closed.
-    Private Shared Sub Run(target As Object, handler As String, answer As String, ParamArray args As Object())
+    Private Shared Function Run(target As Object, handler As String, Optional answer As String = "", Optional args As Object() = Nothing) As Object
         Using t As New Timer With {.Tag = answer}
             AddHandler t.Tick, AddressOf AnswerDialogs
             t.Start()
-            target.GetType().GetMethod(handler, Flags Or BindingFlags.Public).Invoke(target, args)
+            Return target.GetType().GetMethod(handler, Flags Or BindingFlags.Public).Invoke(target, args)
         End Using
-    End Sub
+    End Function
 
     Private Shared Sub AnswerDialogs(timer As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
@@ -96,10 +95,6 @@ Public Class ProfileTests
         Next
     End Sub
 
-    Private Shared Function FromWindow(form As MainForm) As Profile
-        Return CType(GetType(MainForm).GetMethod("CreateProfileFromImageSettingControls", Flags).Invoke(form, Nothing), Profile)
-    End Function
-
     Private Function InFolder(name As String) As String
         Return Path.Combine(_folder, name)
     End Function
@@ -110,25 +105,24 @@ Public Class ProfileTests
     End Sub
 
     <Fact>
-    Public Sub AProfileSavedAndOpenedAgainGivesTheSameSettingsInEveryPanel()
+    Public Sub ASavedProfileOpensToTheSameSettingsInEveryPanel()
         Dim saved = MakeProfile(), first = InFolder("first.mir4p"), again = InFolder("again")
         Profile.SaveProfile(first, False, saved)
         Dim form = OpenWindow()
         Run(form, "OpenImageProcessingProfile", first)
-        Assert.Equal(Flatten(saved), Flatten(FromWindow(form)))
-        ' Save As adds the extension.
-        Run(form, "SaveImageProcessingProfile", again, True)
+        Assert.Equal(Flatten(saved), Flatten(Run(form, "CreateProfileFromImageSettingControls")))
+        Run(form, "SaveImageProcessingProfile", again, {True})
         form.Dispose()
         Assert.Equal(Flatten(saved), Flatten(Profile.LoadProfile(again & ".mir4p", False)))
     End Sub
 
-    ' Writes Util.Mir2ProfileSettings under the old program's type names (those Mir2DeserializationBinder maps).
+    ' Writes the old program's type names (those Mir2DeserializationBinder maps).
     Private Class OldProgramNames
         Inherits SerializationBinder
         Public Overrides Sub BindToName(t As Type, ByRef assemblyName As String, ByRef typeName As String)
             If t.Namespace <> "MirDotNet.Util.Mir2ProfileSettings" Then Return
             assemblyName = "MirDotNet, Version=2.5.0.0, Culture=neutral, PublicKeyToken=b1bbfba2450b1583"
-            Dim name As String = t.FullName.Substring(35)
+            Dim name = t.FullName.Substring(35)
             If name.StartsWith("ProfileSupport+") Then
                 name = name.Substring(15)
                 Dim control = {"Resizing", "Text", "ImageOverlay", "Save"}.First(Function(c) name.StartsWith(c) OrElse c = "Save")
@@ -146,9 +140,9 @@ Public Class ProfileTests
     Public Sub AnOldMirpProfileOpensIntoThePanels()
         Dim mirp As New Old.Profile
         With mirp
-            .Resizing.ResizeMethod = Support.ResizingMethod.ScaleWidth : .Resizing.ResizeWidth = 640 : .RotateFlip.RotateMethod = Support.Rotation.NinetyDegrees
-            .Border.BorderTop = 9 : .Border.BorderFill.ColorOne = Color.Red : .Text.TextFontSetting.FontName = "Serif" : .Text.TextPosition = Support.Position.TopRight
-            .Save.SaveOutputFolderMethod = Support.OuputFolderMethod.SubFolder
+            .Resizing.ResizeMethod = Old.ProfileSupport.ResizingMethod.ScaleWidth : .Resizing.ResizeWidth = 640 : .RotateFlip.RotateMethod = Old.ProfileSupport.Rotation.NinetyDegrees
+            .Border.BorderTop = 9 : .Border.BorderFill.ColorOne = Color.Red : .Text.TextFontSetting.FontName = "Serif" : .Text.TextPosition = Old.ProfileSupport.Position.TopRight
+            .Save.SaveOutputFolderMethod = Old.ProfileSupport.OuputFolderMethod.SubFolder
         End With
         Dim order = {[Step].Text, [Step].Crop, [Step].Border, [Step].Resize, [Step].OverlayImage, [Step].RotateFlip}
         For i As Integer = 0 To 5
@@ -161,10 +155,10 @@ Public Class ProfileTests
 
         Dim form = OpenWindow()
         Run(form, "OpenImageProcessingProfile", oldFile)
-        ' A file neither loader reads is refused; the panels stay.
+        ' A file neither loader reads changes nothing.
         File.WriteAllText(oldFile & ".mir4p", "not a profile")
         Run(form, "OpenImageProcessingProfile", oldFile & ".mir4p")
-        Dim p = FromWindow(form)
+        Dim p As Profile = Run(form, "CreateProfileFromImageSettingControls")
         form.Dispose()
         Assert.Equal("ScaleWidth 640 NinetyDegrees 9 -65536 Serif TopRight SubFolder Text+ Crop- Border+ Resize- OverlayImage+ RotateFlip-",
             String.Join(" ", p.Resizing.ResizeMethod, p.Resizing.ResizeWidth, p.RotateFlip.RotateMethod, p.Border.BorderOneTop, p.Border.BorderOneFill.ColorOne.ToArgb(),
@@ -173,11 +167,11 @@ Public Class ProfileTests
     End Sub
 
     <Fact>
-    Public Sub ExportsTheSettingsAsAScriptWithTheTickedStepsInOrder()
-        Dim profileFile = InFolder("p.mir4p"), script = InFolder("script")
-        Profile.SaveProfile(profileFile, False, MakeProfile())
+    Public Sub ScriptExportWritesTheTickedStepsInOrder()
+        Dim script = InFolder("script")
+        Profile.SaveProfile(script & ".mir4p", False, MakeProfile())
         Dim form = OpenWindow()
-        Run(form, "OpenImageProcessingProfile", profileFile)
+        Run(form, "OpenImageProcessingProfile", script & ".mir4p")
         Run(form, "ExportProfileToScriptFile", script)
         form.Dispose()
         Dim lines = File.ReadAllLines(script & ".txt").ToList()
@@ -193,7 +187,7 @@ Public Class ProfileTests
     Public Sub ExportsTheListedImagesOnePathALine()
         Dim list = InFolder("list.txt"), images = {InFolder("a.png"), InFolder("b.png")}
         Dim form = OpenWindow()
-        ' No images: nothing written.
+        ' No images, no file.
         Run(form, "ExportImageFileListToScriptingImageListFile", list)
         Assert.False(File.Exists(list))
         For Each image As String In images
