@@ -7,8 +7,13 @@ Imports Telerik.WinControls.UI
 ' 003_MirDotNet: the image jobs as the main window runs them: the panels (and the fill, colour and
 ' font dialogs they open) fill a profile, which MeterForm / ImageProcessorHelper apply to images.
 Public Class ImageJobsTests
+    Implements IDisposable
 
     Private ReadOnly _dir As String = Path.Combine(Path.GetTempPath(), "mirjobs" & Guid.NewGuid().ToString("N"))
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Directory.Exists(_dir) Then Directory.Delete(_dir, True)
+    End Sub
 
     Private Function MakeImage(ByVal name As String, ByVal w As Integer, ByVal h As Integer, ByVal c As Color) As String
         Directory.CreateDirectory(_dir)
@@ -57,7 +62,8 @@ Public Class ImageJobsTests
                                          End Sub)
     End Function
 
-    ' Go: the resize and save panels' settings, every listed image processed by the meter window
+    ' Go: the resize and save panels' settings (resolution left at "maintain original", which a
+    ' JPEG read by Mono as 0 dpi must survive), every listed image processed by the meter window
     ' with its progress, the bad one reported, and the replace-existing check finding the output.
     <Fact>
     Public Sub GoWritesEachImageWithTheChosenSizeFormatAndNameAndReportsTheFailedOne()

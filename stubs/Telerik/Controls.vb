@@ -295,6 +295,14 @@ Namespace Telerik.WinControls.UI
         Inherits ProgressBar
         Implements ISupportInitialize
 
+        ''' <summary>
+        ''' Keeps its size when the form scales to its font (only its place moves), as the program's
+        ''' Helper.CorrectControlLocationAndSizeForNonStandardDpiDisplay expects: it then sizes it once.
+        ''' </summary>
+        Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
+            MyBase.ScaleControl(factor, specified And BoundsSpecified.Location)
+        End Sub
+
         Public Property Value1 As Integer
             Get
                 Return Value

@@ -55,6 +55,14 @@ Namespace Telerik.WinControls.UI
         Inherits UserControl
         Implements ISupportInitialize
 
+        ''' <summary>
+        ''' Keeps its size when the form scales to its font (only its place moves), as the program's
+        ''' Helper.CorrectControlLocationAndSizeForNonStandardDpiDisplay expects: it then sizes it once.
+        ''' </summary>
+        Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
+            MyBase.ScaleControl(factor, specified And BoundsSpecified.Location)
+        End Sub
+
         Private ReadOnly _grid As New DataGridView()
         Private _dataSource As Object
         Private _properties As PropertyDescriptorCollection

@@ -51,6 +51,14 @@ Namespace Telerik.WinControls.UI
         Inherits ComboBox
         Implements ISupportInitialize
 
+        ''' <summary>
+        ''' Keeps its size when the form scales to its font (only its place moves), as the program's
+        ''' Helper.CorrectControlLocationAndSizeForNonStandardDpiDisplay expects: it then sizes it once.
+        ''' </summary>
+        Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
+            MyBase.ScaleControl(factor, specified And BoundsSpecified.Location)
+        End Sub
+
         Public Sub New()
             Items = New RadListDataItemCollection(MyBase.Items)
             DropDownListElement = New RadDropDownListElement(Me)
@@ -104,6 +112,14 @@ Namespace Telerik.WinControls.UI
     Public Class RadListControl
         Inherits ListBox
         Implements ISupportInitialize
+
+        ''' <summary>
+        ''' Keeps its size when the form scales to its font (only its place moves), as the program's
+        ''' Helper.CorrectControlLocationAndSizeForNonStandardDpiDisplay expects: it then sizes it once.
+        ''' </summary>
+        Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
+            MyBase.ScaleControl(factor, specified And BoundsSpecified.Location)
+        End Sub
 
         Public Sub New()
             Items = New RadListDataItemCollection(MyBase.Items)
