@@ -89,7 +89,7 @@ Namespace FreeImage
                 End Select
                 Dim flags As Integer = 0
                 Select Case format
-                    Case FreeImageFileFormat.Pbm, FreeImageFileFormat.Pgm, FreeImageFileFormat.Ppm : flags = PNM_SAVE_ASCII
+                    Case FreeImageFileFormat.Pgm, FreeImageFileFormat.Ppm : flags = PNM_SAVE_ASCII
                 End Select
                 Save(format, dib, fileName, flags)
             Finally
@@ -148,11 +148,12 @@ Namespace FreeImage
         End Function
 
         ''' <summary>
-        ''' Frees the old bitmap and returns the converted one, which must exist.
+        ''' Frees the old bitmap and returns the converted one, which must exist. When it does not,
+        ''' the old one is left for the caller's Finally to free.
         ''' </summary>
         Private Shared Function Swap(ByVal oldDib As IntPtr, ByVal newDib As IntPtr) As IntPtr
-            FreeImage_Unload(oldDib)
             If newDib = IntPtr.Zero Then Throw New FreeImageException("FreeImage could not convert the image")
+            FreeImage_Unload(oldDib)
             Return newDib
         End Function
 
