@@ -186,6 +186,7 @@ Public Class MainWindowTests
         Assert.Equal(DockState.Docked, window.DockState)
         Answering(layout & ".mir4w", Sub() Raise(_form, "uiViewOpenWindowLayoutTool_Click"))
         Assert.Equal(DockState.Hidden, window.DockState)
+        Assert.Equal(ToggleState.Off, item.ToggleState)
 
         Raise(_form, "uiViewHideAllWindowsTool_Click")
         Assert.Equal(DockState.Hidden, _form.uiMainRadDockGoToolWindow.DockState)

@@ -58,4 +58,30 @@ Public Class StartTests
         Assert.Equal("uiLanguageEnglishTool", Helper.ConfigurationSettings.SelectedLanguageToolKey)
     End Sub
 
+    ' ErrorReportRun starts the program, lists images, reaches the error report and restores the default settings.
+    <Fact>
+    Public Sub TheErrorReportEndsTheProgramAndARestoreOfTheDefaultSettingsSticks()
+        Dim home As String = Path.Combine(Path.GetTempPath(), "StartTests" & Guid.NewGuid().ToString("N"))
+        Dim images As String() = {Path.Combine(home, "a.png"), Path.Combine(home, "b.png")}
+        Directory.CreateDirectory(home)
+        For Each image As String In images
+            Using made As New Bitmap(300, 200)
+                made.Save(image, Imaging.ImageFormat.Png)
+            End Using
+        Next
+        Dim runner As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ErrorReportRun.exe")
+        Dim start As New ProcessStartInfo("mono", """" & runner & """ """ & String.Join(""" """, images) & """") With {.UseShellExecute = False}
+        start.EnvironmentVariables("HOME") = home
+        start.EnvironmentVariables.Remove("XDG_CONFIG_HOME")
+        Using run As Process = Process.Start(start)
+            Dim ended As Boolean = run.WaitForExit(60000)
+            If Not ended Then run.Kill()
+            Assert.True(ended, "the program did not end after the error report")
+            Assert.Equal(0, run.ExitCode)
+        End Using
+        ' The main window's closing did not write its settings, profile and layout back.
+        Assert.Empty(Directory.GetFiles(home, "*.mir4?", SearchOption.AllDirectories))
+        Directory.Delete(home, True)
+    End Sub
+
 End Class

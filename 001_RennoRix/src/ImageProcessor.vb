@@ -40,6 +40,9 @@ Public Class ImageProcessor
     Private _processingInterpolationMode As System.Drawing.Drawing2D.InterpolationMode = System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
     Private _processingSmoothingMode As System.Drawing.Drawing2D.SmoothingMode = System.Drawing.Drawing2D.SmoothingMode.HighQuality
     Private _processingTextRenderHint As System.Drawing.Text.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
+    ' Mono's text measuring and drawing (libgdiplus over pango and fontconfig) is not safe from
+    ' several threads at once, so the text methods of every instance take turns on this lock.
+    Private Shared ReadOnly _textDrawingLock As New Object
 #End Region
 
 #Region "Properties"
@@ -873,108 +876,110 @@ Public Class ImageProcessor
         '  rotated text. This is possible because Graphics.FillPath draws a rectangle precise
         '  to the rotated text dimensions in addition to the temporary rotated text.
 
-        Try
-            Dim graphic As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(_processImage)
-            graphic.InterpolationMode = _processingInterpolationMode
-            graphic.SmoothingMode = _processingSmoothingMode
-            graphic.TextRenderingHint = _processingTextRenderHint
-            Dim theFont As Font = textFont.CreateFont
-            Dim theSize As New SizeF
-            Dim temporaryBitmap As Bitmap = Nothing
-            Dim theStringFormat As New System.Drawing.StringFormat
-            Select Case textAlignment
-                Case Alignment.Left : theStringFormat.Alignment = StringAlignment.Near
-                Case Alignment.Right : theStringFormat.Alignment = StringAlignment.Far
-                Case Alignment.Center : theStringFormat.Alignment = StringAlignment.Center
-            End Select
-            ' Horizontal and Vertical override any textOrientationAngle passed in, using 0 and 90.
-            ' Only FreeAngle uses the argument. Angles are in degrees, and positive values turn
-            ' clockwise on the y-down image.
-            Select Case textOrientation
-                Case Orientation.Horizontal
-                    textOrientationAngle = 0
-                    textOrientation = Orientation.FreeAngle
-                Case Orientation.Vertical
-                    textOrientationAngle = 90
-                    textOrientation = Orientation.FreeAngle
-                Case Orientation.FreeAngle
-            End Select
-            'Create temporary bitmap for free angle whether or not angle is 0/90 degrees
-            theSize = graphic.MeasureString(text, theFont, New System.Drawing.PointF(0, 0), theStringFormat)
-            Dim maximumLength As Integer = CInt(theSize.Width)
-            If theSize.Height > theSize.Width Then maximumLength = CInt(theSize.Height)
-            ' The canvas must hold the text turned to any angle about its start point. sqrt(2 *
-            ' L^2) is the diagonal of a square of side L, and the canvas is twice that so the
-            ' start point can sit in the middle. Example: text measuring 200 x 40 gives L = 200,
-            ' sqrt(80000) = 282.8, which rounds to 283, plus 1 makes 284, so the canvas is 568 x
-            ' 568.
-            maximumLength = CInt(Math.Sqrt(2 * (maximumLength ^ 2))) + 1
-            ' This constructor takes the resolution of the target image's Graphics. The
-            ' point-sized font therefore covers the same pixels here as when it is filled onto the
-            ' image, and the measured box matches the drawn text.
-            temporaryBitmap = New Bitmap(maximumLength * 2, maximumLength * 2, graphic)
-            Dim temporaryGraphics As Graphics = Graphics.FromImage(temporaryBitmap)
-            temporaryGraphics.InterpolationMode = _processingInterpolationMode
-            temporaryGraphics.SmoothingMode = _processingSmoothingMode
-            temporaryGraphics.TextRenderingHint = _processingTextRenderHint
-            ' The whole canvas, one pixel past every edge, is painted white so that the black text
-            ' fill is the only other content when the box is measured.
-            temporaryGraphics.FillRectangle(New SolidBrush(Color.White), -1, -1, temporaryBitmap.Width + 2, temporaryBitmap.Height + 2)
-            ' Width and height are both maximumLength * 2, so halving them is exact. The same
-            ' centre serves the rotation below and the adjustments after measuring.
-            Dim origin As New PointF(CInt(temporaryBitmap.Width / 2), CInt(temporaryBitmap.Height / 2))
-            Dim graphicPath As New Drawing2D.GraphicsPath(Drawing2D.FillMode.Winding)
-            graphicPath.AddString(text, theFont.FontFamily, theFont.Style, theFont.Size, origin, theStringFormat)
-            Dim graphicMatrix As New Drawing2D.Matrix()
-            graphicMatrix.RotateAt(textOrientationAngle, origin)
-            graphicPath.Transform(graphicMatrix)
-            temporaryGraphics.FillPath(System.Drawing.Brushes.Black, graphicPath)
+        SyncLock _textDrawingLock
+            Try
+                Dim graphic As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(_processImage)
+                graphic.InterpolationMode = _processingInterpolationMode
+                graphic.SmoothingMode = _processingSmoothingMode
+                graphic.TextRenderingHint = _processingTextRenderHint
+                Dim theFont As Font = textFont.CreateFont
+                Dim theSize As New SizeF
+                Dim temporaryBitmap As Bitmap = Nothing
+                Dim theStringFormat As New System.Drawing.StringFormat
+                Select Case textAlignment
+                    Case Alignment.Left : theStringFormat.Alignment = StringAlignment.Near
+                    Case Alignment.Right : theStringFormat.Alignment = StringAlignment.Far
+                    Case Alignment.Center : theStringFormat.Alignment = StringAlignment.Center
+                End Select
+                ' Horizontal and Vertical override any textOrientationAngle passed in, using 0 and 90.
+                ' Only FreeAngle uses the argument. Angles are in degrees, and positive values turn
+                ' clockwise on the y-down image.
+                Select Case textOrientation
+                    Case Orientation.Horizontal
+                        textOrientationAngle = 0
+                        textOrientation = Orientation.FreeAngle
+                    Case Orientation.Vertical
+                        textOrientationAngle = 90
+                        textOrientation = Orientation.FreeAngle
+                    Case Orientation.FreeAngle
+                End Select
+                'Create temporary bitmap for free angle whether or not angle is 0/90 degrees
+                theSize = graphic.MeasureString(text, theFont, New System.Drawing.PointF(0, 0), theStringFormat)
+                Dim maximumLength As Integer = CInt(theSize.Width)
+                If theSize.Height > theSize.Width Then maximumLength = CInt(theSize.Height)
+                ' The canvas must hold the text turned to any angle about its start point. sqrt(2 *
+                ' L^2) is the diagonal of a square of side L, and the canvas is twice that so the
+                ' start point can sit in the middle. Example: text measuring 200 x 40 gives L = 200,
+                ' sqrt(80000) = 282.8, which rounds to 283, plus 1 makes 284, so the canvas is 568 x
+                ' 568.
+                maximumLength = CInt(Math.Sqrt(2 * (maximumLength ^ 2))) + 1
+                ' This constructor takes the resolution of the target image's Graphics. The
+                ' point-sized font therefore covers the same pixels here as when it is filled onto the
+                ' image, and the measured box matches the drawn text.
+                temporaryBitmap = New Bitmap(maximumLength * 2, maximumLength * 2, graphic)
+                Dim temporaryGraphics As Graphics = Graphics.FromImage(temporaryBitmap)
+                temporaryGraphics.InterpolationMode = _processingInterpolationMode
+                temporaryGraphics.SmoothingMode = _processingSmoothingMode
+                temporaryGraphics.TextRenderingHint = _processingTextRenderHint
+                ' The whole canvas, one pixel past every edge, is painted white so that the black text
+                ' fill is the only other content when the box is measured.
+                temporaryGraphics.FillRectangle(New SolidBrush(Color.White), -1, -1, temporaryBitmap.Width + 2, temporaryBitmap.Height + 2)
+                ' Width and height are both maximumLength * 2, so halving them is exact. The same
+                ' centre serves the rotation below and the adjustments after measuring.
+                Dim origin As New PointF(CInt(temporaryBitmap.Width / 2), CInt(temporaryBitmap.Height / 2))
+                Dim graphicPath As New Drawing2D.GraphicsPath(Drawing2D.FillMode.Winding)
+                graphicPath.AddString(text, theFont.FontFamily, theFont.Style, theFont.Size, origin, theStringFormat)
+                Dim graphicMatrix As New Drawing2D.Matrix()
+                graphicMatrix.RotateAt(textOrientationAngle, origin)
+                graphicPath.Transform(graphicMatrix)
+                temporaryGraphics.FillPath(System.Drawing.Brushes.Black, graphicPath)
 
-            Dim theUnsafeImageProcessing As New RennoRixHelper.UnsafeImaging(temporaryBitmap)
-            'GetTextBoundingRectangle gets uses no transparency bounding rectangle - done to temp bitmap
-            Dim temporaryRectangle As System.Drawing.Rectangle = theUnsafeImageProcessing.GetTextBoundingRectangle()
-            ' These values measure how far the box centre sits from the canvas centre, where the
-            ' path started. Example: a canvas 568 wide with a box whose Left is 284 and Width is
-            ' 200 gives 284 - 100 - 284 = -100. translateX below then becomes X + 100 - 100 = X,
-            ' so textPositionPoint ends up as the top-left corner of the rotated text's box, not
-            ' the string origin.
-            Dim imageAdjustmentHeight As Single = (temporaryBitmap.Height / 2) - (temporaryRectangle.Height / 2) - temporaryRectangle.Top
-            Dim imageAdjustmentWidth As Single = (temporaryBitmap.Width / 2) - (temporaryRectangle.Width / 2) - temporaryRectangle.Left
+                Dim theUnsafeImageProcessing As New RennoRixHelper.UnsafeImaging(temporaryBitmap)
+                'GetTextBoundingRectangle gets uses no transparency bounding rectangle - done to temp bitmap
+                Dim temporaryRectangle As System.Drawing.Rectangle = theUnsafeImageProcessing.GetTextBoundingRectangle()
+                ' These values measure how far the box centre sits from the canvas centre, where the
+                ' path started. Example: a canvas 568 wide with a box whose Left is 284 and Width is
+                ' 200 gives 284 - 100 - 284 = -100. translateX below then becomes X + 100 - 100 = X,
+                ' so textPositionPoint ends up as the top-left corner of the rotated text's box, not
+                ' the string origin.
+                Dim imageAdjustmentHeight As Single = (temporaryBitmap.Height / 2) - (temporaryRectangle.Height / 2) - temporaryRectangle.Top
+                Dim imageAdjustmentWidth As Single = (temporaryBitmap.Width / 2) - (temporaryRectangle.Width / 2) - temporaryRectangle.Left
 
-            temporaryGraphics.Dispose()
-            temporaryBitmap.Dispose()
+                temporaryGraphics.Dispose()
+                temporaryBitmap.Dispose()
 
-            'Draw the actual text to rotated image, hopefully picking up and filling with fill pattern
-            Dim graphicPathRotated As New Drawing2D.GraphicsPath(Drawing2D.FillMode.Winding)
-            ' This path is rebuilt at (0,0) with the same text, font, format and angle as the
-            ' measuring path, so the two differ only by translation. Any change to one must be
-            ' made to the other as well, or the measured offsets no longer match.
-            graphicPathRotated.AddString(text, theFont.FontFamily, theFont.Style, theFont.Size, New Point(0, 0), theStringFormat)
+                'Draw the actual text to rotated image, hopefully picking up and filling with fill pattern
+                Dim graphicPathRotated As New Drawing2D.GraphicsPath(Drawing2D.FillMode.Winding)
+                ' This path is rebuilt at (0,0) with the same text, font, format and angle as the
+                ' measuring path, so the two differ only by translation. Any change to one must be
+                ' made to the other as well, or the measured offsets no longer match.
+                graphicPathRotated.AddString(text, theFont.FontFamily, theFont.Style, theFont.Size, New Point(0, 0), theStringFormat)
 
-            Dim graphicMatrixRotate As New Drawing2D.Matrix()
-            graphicMatrixRotate.RotateAt(textOrientationAngle, New Point(0, 0))
-            graphicPathRotated.Transform(graphicMatrixRotate)
+                Dim graphicMatrixRotate As New Drawing2D.Matrix()
+                graphicMatrixRotate.RotateAt(textOrientationAngle, New Point(0, 0))
+                graphicPathRotated.Transform(graphicMatrixRotate)
 
-            Dim graphicMatrixTranslate As New Drawing2D.Matrix()
-            Dim translateX As Single = textPositionPoint.X + CSng(temporaryRectangle.Width / 2) + imageAdjustmentWidth
-            Dim translateY As Single = textPositionPoint.Y + CSng(temporaryRectangle.Height / 2) + imageAdjustmentHeight
-            graphicMatrixTranslate.Translate(translateX, translateY)
-            graphicPathRotated.Transform(graphicMatrixTranslate)
+                Dim graphicMatrixTranslate As New Drawing2D.Matrix()
+                Dim translateX As Single = textPositionPoint.X + CSng(temporaryRectangle.Width / 2) + imageAdjustmentWidth
+                Dim translateY As Single = textPositionPoint.Y + CSng(temporaryRectangle.Height / 2) + imageAdjustmentHeight
+                graphicMatrixTranslate.Translate(translateX, translateY)
+                graphicPathRotated.Transform(graphicMatrixTranslate)
 
-            ' The brush rectangle is the measured box at its final position, so gradient or
-            ' pattern fills span the visible rotated text.
-            Dim theBrush As Brush = textFill.CreateBrush(New Rectangle(textPositionPoint.X, _
-                                  textPositionPoint.Y, _
-                                  Convert.ToInt32(temporaryRectangle.Width), _
-                                  Convert.ToInt32(temporaryRectangle.Height)), _
-                                  textTransparencyPercentage)
-            graphic.FillPath(theBrush, graphicPathRotated)
-            graphic.Dispose()
+                ' The brush rectangle is the measured box at its final position, so gradient or
+                ' pattern fills span the visible rotated text.
+                Dim theBrush As Brush = textFill.CreateBrush(New Rectangle(textPositionPoint.X, _
+                                      textPositionPoint.Y, _
+                                      Convert.ToInt32(temporaryRectangle.Width), _
+                                      Convert.ToInt32(temporaryRectangle.Height)), _
+                                      textTransparencyPercentage)
+                graphic.FillPath(theBrush, graphicPathRotated)
+                graphic.Dispose()
 
-            _processImageHasChangedDuringProcessing = True
-        Catch ex As Exception
-            Throw New ImageProcessorException("AddText Method: Unhandled exception occured")
-        End Try
+                _processImageHasChangedDuringProcessing = True
+            Catch ex As Exception
+                Throw New ImageProcessorException("AddText Method: Unhandled exception occured")
+            End Try
+        End SyncLock
     End Sub
 
     Public Sub AddTextByPosition(ByVal text As String, ByVal textFont As TextFont, ByVal textFill As Fill, ByVal textOrientation As Orientation, _
@@ -1005,90 +1010,92 @@ Public Class ImageProcessor
         '  rotated text. This is possible because Graphics.FillPath draws a rectangle precise
         '  to the rotated text dimensions in addition to the temporary rotated text.
 
-        Try
-            Dim graphic As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(_processImage)
-            graphic.InterpolationMode = _processingInterpolationMode
-            graphic.SmoothingMode = _processingSmoothingMode
-            graphic.TextRenderingHint = _processingTextRenderHint
-            Dim theFont As Font = textFont.CreateFont
-            Dim theSize As New SizeF
-            Dim temporaryBitmap As Bitmap = Nothing
-            Dim theStringFormat As New System.Drawing.StringFormat
-            Select Case textAlignment
-                Case Alignment.Left : theStringFormat.Alignment = StringAlignment.Near
-                Case Alignment.Right : theStringFormat.Alignment = StringAlignment.Far
-                Case Alignment.Center : theStringFormat.Alignment = StringAlignment.Center
-            End Select
-            Select Case textOrientation
-                Case Orientation.Horizontal
-                    textOrientationAngle = 0
-                    textOrientation = Orientation.FreeAngle
-                Case Orientation.Vertical
-                    textOrientationAngle = 90
-                    textOrientation = Orientation.FreeAngle
-                Case Orientation.FreeAngle
-            End Select
-            'Create temporary bitmap for free angle whether or not angle is 0/90 degrees
-            theSize = graphic.MeasureString(text, theFont, New System.Drawing.PointF(0, 0), theStringFormat)
-            Dim maximumLength As Integer = CInt(theSize.Width)
-            If theSize.Height > theSize.Width Then maximumLength = CInt(theSize.Height)
-            maximumLength = CInt(Math.Sqrt(2 * (maximumLength ^ 2))) + 1
-            temporaryBitmap = New Bitmap(maximumLength * 2, maximumLength * 2, graphic)
-            Dim temporaryGraphics As Graphics = Graphics.FromImage(temporaryBitmap)
-            temporaryGraphics.InterpolationMode = _processingInterpolationMode
-            temporaryGraphics.SmoothingMode = _processingSmoothingMode
-            temporaryGraphics.TextRenderingHint = _processingTextRenderHint
-            temporaryGraphics.FillRectangle(New SolidBrush(Color.White), -1, -1, temporaryBitmap.Width + 2, temporaryBitmap.Height + 2)
-            Dim origin As New PointF(CInt(temporaryBitmap.Width / 2), CInt(temporaryBitmap.Height / 2))
-            Dim graphicPath As New Drawing2D.GraphicsPath(Drawing2D.FillMode.Winding)
-            graphicPath.AddString(text, theFont.FontFamily, theFont.Style, theFont.Size, origin, theStringFormat)
-            Dim graphicMatrix As New Drawing2D.Matrix()
-            graphicMatrix.RotateAt(textOrientationAngle, origin)
-            graphicPath.Transform(graphicMatrix)
-            temporaryGraphics.FillPath(System.Drawing.Brushes.Black, graphicPath)
+        SyncLock _textDrawingLock
+            Try
+                Dim graphic As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(_processImage)
+                graphic.InterpolationMode = _processingInterpolationMode
+                graphic.SmoothingMode = _processingSmoothingMode
+                graphic.TextRenderingHint = _processingTextRenderHint
+                Dim theFont As Font = textFont.CreateFont
+                Dim theSize As New SizeF
+                Dim temporaryBitmap As Bitmap = Nothing
+                Dim theStringFormat As New System.Drawing.StringFormat
+                Select Case textAlignment
+                    Case Alignment.Left : theStringFormat.Alignment = StringAlignment.Near
+                    Case Alignment.Right : theStringFormat.Alignment = StringAlignment.Far
+                    Case Alignment.Center : theStringFormat.Alignment = StringAlignment.Center
+                End Select
+                Select Case textOrientation
+                    Case Orientation.Horizontal
+                        textOrientationAngle = 0
+                        textOrientation = Orientation.FreeAngle
+                    Case Orientation.Vertical
+                        textOrientationAngle = 90
+                        textOrientation = Orientation.FreeAngle
+                    Case Orientation.FreeAngle
+                End Select
+                'Create temporary bitmap for free angle whether or not angle is 0/90 degrees
+                theSize = graphic.MeasureString(text, theFont, New System.Drawing.PointF(0, 0), theStringFormat)
+                Dim maximumLength As Integer = CInt(theSize.Width)
+                If theSize.Height > theSize.Width Then maximumLength = CInt(theSize.Height)
+                maximumLength = CInt(Math.Sqrt(2 * (maximumLength ^ 2))) + 1
+                temporaryBitmap = New Bitmap(maximumLength * 2, maximumLength * 2, graphic)
+                Dim temporaryGraphics As Graphics = Graphics.FromImage(temporaryBitmap)
+                temporaryGraphics.InterpolationMode = _processingInterpolationMode
+                temporaryGraphics.SmoothingMode = _processingSmoothingMode
+                temporaryGraphics.TextRenderingHint = _processingTextRenderHint
+                temporaryGraphics.FillRectangle(New SolidBrush(Color.White), -1, -1, temporaryBitmap.Width + 2, temporaryBitmap.Height + 2)
+                Dim origin As New PointF(CInt(temporaryBitmap.Width / 2), CInt(temporaryBitmap.Height / 2))
+                Dim graphicPath As New Drawing2D.GraphicsPath(Drawing2D.FillMode.Winding)
+                graphicPath.AddString(text, theFont.FontFamily, theFont.Style, theFont.Size, origin, theStringFormat)
+                Dim graphicMatrix As New Drawing2D.Matrix()
+                graphicMatrix.RotateAt(textOrientationAngle, origin)
+                graphicPath.Transform(graphicMatrix)
+                temporaryGraphics.FillPath(System.Drawing.Brushes.Black, graphicPath)
 
-            Dim theUnsafeImageProcessing As New RennoRixHelper.UnsafeImaging(temporaryBitmap)
-            'GetTextBoundingRectangle gets uses no transparency bounding rectangle - done to temp bitmap
-            Dim temporaryRectangle As System.Drawing.Rectangle = theUnsafeImageProcessing.GetTextBoundingRectangle()
-            Dim imageAdjustmentHeight As Single = (temporaryBitmap.Height / 2) - (temporaryRectangle.Height / 2) - temporaryRectangle.Top
-            Dim imageAdjustmentWidth As Single = (temporaryBitmap.Width / 2) - (temporaryRectangle.Width / 2) - temporaryRectangle.Left
+                Dim theUnsafeImageProcessing As New RennoRixHelper.UnsafeImaging(temporaryBitmap)
+                'GetTextBoundingRectangle gets uses no transparency bounding rectangle - done to temp bitmap
+                Dim temporaryRectangle As System.Drawing.Rectangle = theUnsafeImageProcessing.GetTextBoundingRectangle()
+                Dim imageAdjustmentHeight As Single = (temporaryBitmap.Height / 2) - (temporaryRectangle.Height / 2) - temporaryRectangle.Top
+                Dim imageAdjustmentWidth As Single = (temporaryBitmap.Width / 2) - (temporaryRectangle.Width / 2) - temporaryRectangle.Left
 
-            temporaryGraphics.Dispose()
-            temporaryBitmap.Dispose()
+                temporaryGraphics.Dispose()
+                temporaryBitmap.Dispose()
 
-            'Draw the actual text to rotated image, hopefully picking up and filling with fill pattern
-            theSize = New SizeF(CSng(temporaryRectangle.Width), CSng(temporaryRectangle.Height))
-            ' The position is computed from the measured box size rather than the unrotated string
-            ' size, so rotated text is placed by its visible extent. The point is again the box's
-            ' top-left corner, as in AddText.
-            Dim thePositionPoint As Point = CalculateXAndYByPositionWithOffset(textPosition, _processImage.Size, _
-                                        theSize.ToSize, textPositionOffsetX, textPositionOffsetY)
+                'Draw the actual text to rotated image, hopefully picking up and filling with fill pattern
+                theSize = New SizeF(CSng(temporaryRectangle.Width), CSng(temporaryRectangle.Height))
+                ' The position is computed from the measured box size rather than the unrotated string
+                ' size, so rotated text is placed by its visible extent. The point is again the box's
+                ' top-left corner, as in AddText.
+                Dim thePositionPoint As Point = CalculateXAndYByPositionWithOffset(textPosition, _processImage.Size, _
+                                            theSize.ToSize, textPositionOffsetX, textPositionOffsetY)
 
-            Dim graphicPathRotated As New Drawing2D.GraphicsPath(Drawing2D.FillMode.Winding)
-            graphicPathRotated.AddString(text, theFont.FontFamily, theFont.Style, theFont.Size, New Point(0, 0), theStringFormat)
+                Dim graphicPathRotated As New Drawing2D.GraphicsPath(Drawing2D.FillMode.Winding)
+                graphicPathRotated.AddString(text, theFont.FontFamily, theFont.Style, theFont.Size, New Point(0, 0), theStringFormat)
 
-            Dim graphicMatrixRotate As New Drawing2D.Matrix()
-            graphicMatrixRotate.RotateAt(textOrientationAngle, New Point(0, 0))
-            graphicPathRotated.Transform(graphicMatrixRotate)
+                Dim graphicMatrixRotate As New Drawing2D.Matrix()
+                graphicMatrixRotate.RotateAt(textOrientationAngle, New Point(0, 0))
+                graphicPathRotated.Transform(graphicMatrixRotate)
 
-            Dim graphicMatrixTranslate As New Drawing2D.Matrix()
-            Dim translateX As Single = thePositionPoint.X + CSng(temporaryRectangle.Width / 2) + imageAdjustmentWidth
-            Dim translateY As Single = thePositionPoint.Y + CSng(temporaryRectangle.Height / 2) + imageAdjustmentHeight
-            graphicMatrixTranslate.Translate(translateX, translateY)
-            graphicPathRotated.Transform(graphicMatrixTranslate)
+                Dim graphicMatrixTranslate As New Drawing2D.Matrix()
+                Dim translateX As Single = thePositionPoint.X + CSng(temporaryRectangle.Width / 2) + imageAdjustmentWidth
+                Dim translateY As Single = thePositionPoint.Y + CSng(temporaryRectangle.Height / 2) + imageAdjustmentHeight
+                graphicMatrixTranslate.Translate(translateX, translateY)
+                graphicPathRotated.Transform(graphicMatrixTranslate)
 
-            Dim theBrush As Brush = textFill.CreateBrush(New Rectangle(thePositionPoint.X, _
-                                  thePositionPoint.Y, _
-                                  Convert.ToInt32(temporaryRectangle.Width), _
-                                  Convert.ToInt32(temporaryRectangle.Height)), _
-                                  textTransparencyPercentage)
-            graphic.FillPath(theBrush, graphicPathRotated)
-            graphic.Dispose()
+                Dim theBrush As Brush = textFill.CreateBrush(New Rectangle(thePositionPoint.X, _
+                                      thePositionPoint.Y, _
+                                      Convert.ToInt32(temporaryRectangle.Width), _
+                                      Convert.ToInt32(temporaryRectangle.Height)), _
+                                      textTransparencyPercentage)
+                graphic.FillPath(theBrush, graphicPathRotated)
+                graphic.Dispose()
 
-            _processImageHasChangedDuringProcessing = True
-        Catch ex As Exception
-            Throw New ImageProcessorException("AddTextByPosition Method: Unhandled exception occured")
-        End Try
+                _processImageHasChangedDuringProcessing = True
+            Catch ex As Exception
+                Throw New ImageProcessorException("AddTextByPosition Method: Unhandled exception occured")
+            End Try
+        End SyncLock
     End Sub
 
     ''' <summary>

@@ -141,8 +141,8 @@ Partial Class MainForm
             Thread.CurrentThread.CurrentCulture = currentCulturalInfo
         End If
 
-        ' Loading a layout can change which windows are auto-hidden, so every View menu check is
-        ' recomputed from the new dock states.
+        ' Loading a layout can change which windows are hidden or auto-hidden, so every View menu
+        ' check is recomputed from the new dock states.
         SynchronizeMenuItemChecksForDockingControls(uiViewSelectImagesTool, uiMainRadDockSelectImagesToolWindow)
         SynchronizeMenuItemChecksForDockingControls(uiViewProcessingOptionsTool, uiMainRadDockProcessingOptionsToolWindow)
         SynchronizeMenuItemChecksForDockingControls(uiViewResizingOptionsTool, uiMainRadDockResizingOptionsToolWindow)
@@ -178,9 +178,9 @@ Partial Class MainForm
     ''' <remarks></remarks>
     Private Sub SynchronizeMenuItemChecksForDockingControls(menuItem As RadMenuItem, dockingToolWindow As ToolWindow)
 
-        ' Only AutoHide counts as hidden. Docked, floating and tabbed windows all show a checked
-        ' menu item.
-        If dockingToolWindow.DockState = DockState.AutoHide Then
+        ' AutoHide and Hidden count as hidden. Docked, floating and tabbed windows all show a
+        ' checked menu item.
+        If dockingToolWindow.DockState = DockState.AutoHide OrElse dockingToolWindow.DockState = DockState.Hidden Then
             menuItem.ToggleState = Telerik.WinControls.Enumerations.ToggleState.Off
         Else
             menuItem.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On

@@ -117,7 +117,11 @@ Friend Class ViewImageControl
         ' The preview runs off the UI thread, so every panel change below goes through the Display
         ' helpers, which marshal to the UI thread.
         _processingThread = New Thread(AddressOf DoImageProcessingPreview)
-        _processingThread.Start()
+        ' Under Mono a new thread runs the flowed context's culture callbacks as it starts, and an
+        ' Abort that lands there ends the whole process, so no context flows to the preview thread.
+        Using ExecutionContext.SuppressFlow()
+            _processingThread.Start()
+        End Using
     End Sub
 
     ''' <summary>

@@ -29,10 +29,18 @@ Namespace My
             Return MyBase.OnInitialize(commandLineArgs)
         End Function
 
+        ' The error report is the last thing the program does: it ends here, without the main
+        ' window's closing, which would write its settings, profile and layout back over a Restore
+        ' Default Settings, and without disposing the main window, which can hang. The report itself
+        ' is disposed, so that under Mono the message boxes it owned do not lay it out from the
+        ' finalizer thread as the program ends. A downloaded update is still handed on.
         Private Sub MyApplication_UnhandledException(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException
             Dim theErrorForm As New ErrorForm
             theErrorForm.TheException = e.Exception
             theErrorForm.ShowDialog()
+            theErrorForm.Dispose()
+            OnShutdown()
+            Environment.Exit(0)
         End Sub
 
         ' Hands a downloaded update over to the updater, which waits for this program to end.
