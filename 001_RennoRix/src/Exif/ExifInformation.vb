@@ -113,7 +113,7 @@ Friend NotInheritable Class ExifInformation
         list.Add(New ExifTag(&H12D, "Transfer function", "TransferFunction", ExifTag.ExifTagType.Short, ExifTag.ExifTagVersion.TwoPointOne))
         list.Add(New ExifTag(&H13E, "White point chromaticity", "WhitePoint", ExifTag.ExifTagType.Rational, ExifTag.ExifTagVersion.TwoPointOne))
         list.Add(New ExifTag(&H13F, "Chromaticities of primaries", "PrimaryChromaticities", ExifTag.ExifTagType.Rational, ExifTag.ExifTagVersion.TwoPointOne))
-        list.Add(New ExifTag(&H211, "Color space transformation matrix coefficients", "TransferFunction", ExifTag.ExifTagType.Rational, ExifTag.ExifTagVersion.TwoPointOne))
+        list.Add(New ExifTag(&H211, "Color space transformation matrix coefficients", "YCbCrCoefficients", ExifTag.ExifTagType.Rational, ExifTag.ExifTagVersion.TwoPointOne))
         list.Add(New ExifTag(&H214, "Pair of black and white reference values", "ReferenceBlackWhite", ExifTag.ExifTagType.Rational, ExifTag.ExifTagVersion.TwoPointOne))
         list.Add(New ExifTag(&H132, "File change date and time", "DateTime", ExifTag.ExifTagType.Ascii, ExifTag.ExifTagVersion.TwoPointOne))
         list.Add(New ExifTag(&H10E, "Image title", "ImageDescription", ExifTag.ExifTagType.Ascii, ExifTag.ExifTagVersion.TwoPointOne))
@@ -121,7 +121,7 @@ Friend NotInheritable Class ExifInformation
         list.Add(New ExifTag(&H110, "Image input equipment model", "Model", ExifTag.ExifTagType.Ascii, ExifTag.ExifTagVersion.TwoPointOne))
         list.Add(New ExifTag(&H131, "Software used", "Software", ExifTag.ExifTagType.Ascii, ExifTag.ExifTagVersion.TwoPointOne))
         list.Add(New ExifTag(&H13B, "Person who created the image", "Artist", ExifTag.ExifTagType.Ascii, ExifTag.ExifTagVersion.TwoPointOne))
-        list.Add(New ExifTag(&HD68, "Copyright holder", "Copyright", ExifTag.ExifTagType.Ascii, ExifTag.ExifTagVersion.TwoPointOne))
+        list.Add(New ExifTag(&H8298, "Copyright holder", "Copyright", ExifTag.ExifTagType.Ascii, ExifTag.ExifTagVersion.TwoPointOne))
         ' Undefined-typed entries carry raw bytes whose layout depends on the tag, so their text
         ' depends entirely on ExifTag.GetValue.
         list.Add(New ExifTag(&H9000, "Exif version", "ExifVersion", ExifTag.ExifTagType.Undefined, ExifTag.ExifTagVersion.TwoPointOne))
@@ -204,7 +204,7 @@ Friend NotInheritable Class ExifInformation
         list.Add(New ExifTag(&HA404, "Digital zoom ratio", "DigitalZoomRatio", ExifTag.ExifTagType.Rational, ExifTag.ExifTagVersion.TwoPointTwo))
         list.Add(New ExifTag(&HA405, "Focal length in 35 mm film", "FocalLengthIn35mmFilm", ExifTag.ExifTagType.Short, ExifTag.ExifTagVersion.TwoPointTwo))
         list.Add(New ExifTag(&HA406, "Scene capture type", "SceneCaptureType", ExifTag.ExifTagType.Short, ExifTag.ExifTagVersion.TwoPointTwo))
-        list.Add(New ExifTag(&HA407, "Gain control", "GainControl", ExifTag.ExifTagType.Rational, ExifTag.ExifTagVersion.TwoPointTwo))
+        list.Add(New ExifTag(&HA407, "Gain control", "GainControl", ExifTag.ExifTagType.Short, ExifTag.ExifTagVersion.TwoPointTwo))
         list.Add(New ExifTag(&HA408, "Contrast", "Contrast", ExifTag.ExifTagType.Short, ExifTag.ExifTagVersion.TwoPointTwo))
         list.Add(New ExifTag(&HA409, "Saturation", "Saturation", ExifTag.ExifTagType.Short, ExifTag.ExifTagVersion.TwoPointTwo))
         list.Add(New ExifTag(&HA40A, "Sharpness", "Sharpness", ExifTag.ExifTagType.Short, ExifTag.ExifTagVersion.TwoPointTwo))
