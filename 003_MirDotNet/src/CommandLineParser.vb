@@ -139,6 +139,7 @@ Class CommandLineParser
                                 Me._maximumParallelImages = convVal
                             End If
                         Catch excp As InvalidCastException
+                        Catch excp As OverflowException
                         End Try
                     End If
                     Continue For
