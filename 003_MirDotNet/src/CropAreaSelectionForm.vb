@@ -194,8 +194,14 @@ Partial Friend Class CropAreaSelectionForm
 
         ' A drag that leaves the box to the left or top gives negative coordinates, which are
         ' clamped to the image edge.
-        If realRectangle.X < 0 Then realRectangle.X = 0
-        If realRectangle.Y < 0 Then realRectangle.Y = 0
+        If realRectangle.X < 0 Then
+            realRectangle.Width = Math.Max(0, realRectangle.Width + realRectangle.X)
+            realRectangle.X = 0
+        End If
+        If realRectangle.Y < 0 Then
+            realRectangle.Height = Math.Max(0, realRectangle.Height + realRectangle.Y)
+            realRectangle.Y = 0
+        End If
 
         ' This maps display pixels back to image pixels. At 49%, a display X of 49 becomes 100.
         Dim cropRectangle As Rectangle = New Rectangle() With { _
