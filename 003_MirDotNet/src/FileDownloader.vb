@@ -213,7 +213,7 @@ Friend Class FileDownloader
         Dim socket As Net.Sockets.Socket = Nothing
         Dim totalBytesRead As Integer = 0
         Try
-            socket = New Net.Sockets.Socket(Net.Sockets.AddressFamily.InterNetwork, Net.Sockets.SocketType.Stream, Net.Sockets.ProtocolType.Tcp)
+            socket = New Net.Sockets.Socket(_theServerEndPoint.AddressFamily, Net.Sockets.SocketType.Stream, Net.Sockets.ProtocolType.Tcp)
             socket.Connect(_theServerEndPoint)
             If socket Is Nothing Then
                 RaiseEvent Failed(_uniqueID, "Socket Failed to Initialise!")
@@ -259,6 +259,9 @@ Friend Class FileDownloader
                         Return False
                     End If
                     bytesRead = socket.Receive(byteContainer)
+                    If bytesRead = 0 Then
+                        Throw New IO.IOException("The connection closed before the download completed")
+                    End If
                     If headerComplete = False Then
                         ' ASCII decoding maps each byte to one char, so eohPos is also a byte
                         ' offset. The body starts at eohPos + 4, just past CRLFCRLF.
@@ -297,6 +300,9 @@ Friend Class FileDownloader
                                     End If
                             End Select
                             ' Get body length and report to listeners
+                            If _responseHeader.HeaderFields.Item("Content-Length") Is Nothing Then
+                                Throw New IO.IOException("The response has no Content-Length")
+                            End If
                             bodyLength = CInt(_responseHeader.HeaderFields.Item("Content-Length"))
                             ' For a range response Content-Length is the size of the range,
                             ' not of the whole file. A value that is not numeric throws, and
@@ -326,7 +332,7 @@ Friend Class FileDownloader
 
                     ' totalBytesRead counts body bytes only, so it is compared with
                     ' Content-Length and never with the raw bytes received.
-                    If totalBytesRead >= bodyLength Then
+                    If headerComplete AndAlso totalBytesRead >= bodyLength Then
                         downloadComplete = True
                     End If
                 End While
@@ -397,7 +403,7 @@ Friend Class FileDownloader
         Dim headerString As String = ""
         Dim socket As Net.Sockets.Socket = Nothing
         Try
-            socket = New Net.Sockets.Socket(Net.Sockets.AddressFamily.InterNetwork, Net.Sockets.SocketType.Stream, Net.Sockets.ProtocolType.Tcp)
+            socket = New Net.Sockets.Socket(_theServerEndPoint.AddressFamily, Net.Sockets.SocketType.Stream, Net.Sockets.ProtocolType.Tcp)
             socket.Connect(_theServerEndPoint)
             If socket Is Nothing Then
                 Return False
