@@ -30,8 +30,9 @@ Friend Class FillPreviewControl
         e.Graphics.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
         e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
         Dim rect As New Rectangle(0, 0, Me.Width, Me.Height)
-        Dim br As Brush = _fill.CreateBrush(rect, 0)
-        e.Graphics.FillRectangle(br, rect)
+        Using br As Brush = _fill.CreateBrush(rect, 0)
+            e.Graphics.FillRectangle(br, rect)
+        End Using
     End Sub
 
     ''' <summary>
@@ -39,6 +40,7 @@ Friend Class FillPreviewControl
     ''' repaint.
     ''' </summary>
     Protected Overrides Sub OnResize(ByVal e As System.EventArgs)
+        MyBase.OnResize(e)
         Invalidate()
     End Sub
 End Class
