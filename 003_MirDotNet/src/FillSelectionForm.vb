@@ -340,6 +340,8 @@ Friend Class FillSelectionForm
                 Exit Select
 
         End Select
+
+        cpf.Dispose()
     End Sub
 
     ''' <summary>
@@ -480,6 +482,7 @@ Friend Class FillSelectionForm
         hatches.Add(New Hatch(HatchStyle.LightDownwardDiagonal, SpaceTitleCase(HatchStyle.LightDownwardDiagonal.ToString())))
         hatches.Add(New Hatch(HatchStyle.LightHorizontal, SpaceTitleCase(HatchStyle.LightHorizontal.ToString())))
         hatches.Add(New Hatch(HatchStyle.LightUpwardDiagonal, SpaceTitleCase(HatchStyle.LightUpwardDiagonal.ToString())))
+        hatches.Add(New Hatch(HatchStyle.LightVertical, SpaceTitleCase(HatchStyle.LightVertical.ToString())))
         hatches.Add(New Hatch(HatchStyle.Cross, SpaceTitleCase(HatchStyle.Cross.ToString())))
         hatches.Add(New Hatch(HatchStyle.Horizontal, SpaceTitleCase(HatchStyle.Horizontal.ToString())))
         hatches.Add(New Hatch(HatchStyle.NarrowHorizontal, SpaceTitleCase(HatchStyle.NarrowHorizontal.ToString())))
