@@ -58,7 +58,9 @@ Class FontFillPreviewControl
 
         Dim rect = New Rectangle(0, 0, Width, Height)
 
-        e.Graphics.FillRectangle(New SolidBrush(BackColor), rect)
+        Using backBrush As New SolidBrush(BackColor)
+            e.Graphics.FillRectangle(backBrush, rect)
+        End Using
 
         If (BorderStyle = BorderStyle.None) Then
             Dim borderPen = New Pen(GetTweakThemeBorderColour(), 1)
@@ -67,6 +69,7 @@ Class FontFillPreviewControl
             ' x=181 and y=40, inside the control.
             Dim imgRect As Rectangle = New Rectangle(0, 0, Width - 1, Height - 1)
             e.Graphics.DrawRectangle(borderPen, imgRect)
+            borderPen.Dispose()
         End If
 
 
@@ -80,9 +83,12 @@ Class FontFillPreviewControl
         ' than the whole panel.
         Dim theBrush = _fill.CreateBrush(New Rectangle(0, 0, Convert.ToInt32(size.Width), Convert.ToInt32(size.Height)), 0)
         e.Graphics.DrawString(_text, theFont, theBrush, 0, 0)
+        theBrush.Dispose()
+        theFont.Dispose()
     End Sub
 
     Protected Overrides Sub OnResize(ByVal e As System.EventArgs)
+        MyBase.OnResize(e)
         ' The border depends on Width and Height, so any size change must repaint.
         Invalidate()
     End Sub
