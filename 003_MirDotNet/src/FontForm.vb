@@ -210,6 +210,7 @@ Partial Class FontForm
             End If
          End If
       Next
+      fontCollection.Dispose()
 
       'for when there is no valid FontName defined (new Font created_ then select 1st item in list
       If theSelectedFont.FontName = "" Then
@@ -229,24 +230,28 @@ Partial Class FontForm
 
       Try
          previewFont = New Font(familyName, 12, FontStyle.Regular)
+         previewFont.Dispose()
          Return FontStyle.Regular
       Catch ex As ArgumentException
       End Try
 
       Try
          previewFont = New Font(familyName, 12, FontStyle.Bold)
+         previewFont.Dispose()
          Return FontStyle.Bold
       Catch ex As ArgumentException
       End Try
 
       Try
          previewFont = New Font(familyName, 12, FontStyle.Italic)
+         previewFont.Dispose()
          Return FontStyle.Italic
       Catch ex As ArgumentException
       End Try
 
       Try
          previewFont = New Font(familyName, 12, FontStyle.Bold Or FontStyle.Italic)
+         previewFont.Dispose()
          Return FontStyle.Bold Or FontStyle.Italic
       Catch ex As ArgumentException
       End Try
@@ -277,36 +282,42 @@ Partial Class FontForm
 
       Try
          previewFont = New Font(familyName, 12, FontStyle.Regular)
+         previewFont.Dispose()
       Catch ex As ArgumentException
          regularAllowed = False
       End Try
 
       Try
          previewFont = New Font(familyName, 12, FontStyle.Bold)
+         previewFont.Dispose()
       Catch ex As ArgumentException
          boldAllowed = False
       End Try
 
       Try
          previewFont = New Font(familyName, 12, FontStyle.Italic)
+         previewFont.Dispose()
       Catch ex As ArgumentException
          italicAllowed = False
       End Try
 
       Try
          previewFont = New Font(familyName, 12, FontStyle.Bold Or FontStyle.Italic)
+         previewFont.Dispose()
       Catch ex As ArgumentException
          boldItalicAllowed = False
       End Try
 
       Try
          previewFont = New Font(familyName, 12, FontStyle.Underline)
+         previewFont.Dispose()
          uiFontEffectsUnderlineCheckbox.Enabled = True
       Catch ex As ArgumentException
          uiFontEffectsUnderlineCheckbox.Enabled = False
       End Try
       Try
          previewFont = New Font(familyName, 12, FontStyle.Strikeout)
+         previewFont.Dispose()
          uiFontEffectsStrikeoutCheckbox.Enabled = True
       Catch ex As ArgumentException
          uiFontEffectsStrikeoutCheckbox.Enabled = False
