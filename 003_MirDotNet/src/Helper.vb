@@ -401,6 +401,8 @@ Friend NotInheritable Class Helper
             Return False
         Catch ex As System.IO.PathTooLongException
             Return False
+        Catch ex As OverflowException
+            Return False
         Catch ex As NotSupportedException
             Return False
         End Try
@@ -437,6 +439,9 @@ Friend NotInheritable Class Helper
             ' such as "1.5" or "12a" throws FormatException and shows the enter-number message.
             numValue = Convert.ToInt32(theTextBox.Text.Trim, System.Globalization.CultureInfo.InvariantCulture)
         Catch ex As FormatException
+            theErrorProvider.SetError(theTextBox, My.Resources.Resource.ErrorProvider_Message_EnterNumber)
+            Exit Sub
+        Catch ex As OverflowException
             theErrorProvider.SetError(theTextBox, My.Resources.Resource.ErrorProvider_Message_EnterNumber)
             Exit Sub
         End Try
