@@ -545,6 +545,8 @@ Friend Class ImageFilesControl
                         result = Directory.GetFiles(fileSystemEntry)
                     Catch ex As UnauthorizedAccessException
                         Continue For
+                    Catch ex As IOException
+                        Continue For
                     End Try
                     '-- the files we get back are all we have access to
                     '-- the files are from the specified directory only
