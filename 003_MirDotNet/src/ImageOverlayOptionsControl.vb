@@ -50,8 +50,14 @@ Friend Class ImageOverlayOptionsControl
                     Me.uiOverlayPositionXAndYYCoordinateTextbox.Enabled = False
 
                     Me.uiOverlayPositionFixedOffsetGroupbox.Enabled = True
-                    Me.uiOverlayPositionFixedOffsetXOffsetTextbox.Enabled = True
-                    Me.uiOverlayPositionFixedOffsetYOffsetTextbox.Enabled = True
+                    Me.uiOverlayPositionFixedOffsetXOffsetTextbox.Enabled = _
+                        Me.uiOverlayPositionFixedOffsetTopMiddleRadioButton.ToggleState <> Enumerations.ToggleState.On AndAlso _
+                        Me.uiOverlayPositionFixedOffsetMiddleMiddleRadioButton.ToggleState <> Enumerations.ToggleState.On AndAlso _
+                        Me.uiOverlayPositionFixedOffsetBottomMiddleRadioButton.ToggleState <> Enumerations.ToggleState.On
+                    Me.uiOverlayPositionFixedOffsetYOffsetTextbox.Enabled = _
+                        Me.uiOverlayPositionFixedOffsetMiddleLeftRadioButton.ToggleState <> Enumerations.ToggleState.On AndAlso _
+                        Me.uiOverlayPositionFixedOffsetMiddleMiddleRadioButton.ToggleState <> Enumerations.ToggleState.On AndAlso _
+                        Me.uiOverlayPositionFixedOffsetMiddleRightRadioButton.ToggleState <> Enumerations.ToggleState.On
 
             End Select
             RaiseEvent SettingsChanged(Me, New EventArgs)
@@ -419,6 +425,7 @@ Friend Class ImageOverlayOptionsControl
 
         Dim theImageOverlayProfile As ProfileSettings.ImageOverlayProfile = theProfile.ImageOverlay
         With theImageOverlayProfile
+            Dim theParsedValue As Integer
             If Me.uiOverlayTransparencyAlphaChannelRadiobutton.ToggleState = Enumerations.ToggleState.On Then
                 .ImageOverlayTransparency = ImageProcessor.ImageOverlayTransparency.ExistingImageTransparency
             End If
@@ -441,15 +448,13 @@ Friend Class ImageOverlayOptionsControl
             ' An empty box is stored as -1. Typed input is at most 4 characters (MaxLength), so a
             ' value made of 0 to 9 digits fits in Int32, the largest being 9999.
             If Me.uiOverlayPositionXAndYXCoordinateTextbox.Text <> "" Then
-                .ImageOverlayPositionX = Convert.ToInt32(Me.uiOverlayPositionXAndYXCoordinateTextbox.Text, _
-                                                                  System.Globalization.CultureInfo.InvariantCulture)
+                If Integer.TryParse(Me.uiOverlayPositionXAndYXCoordinateTextbox.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, theParsedValue) Then .ImageOverlayPositionX = theParsedValue
             Else
                 .ImageOverlayPositionX = -1
             End If
 
             If Me.uiOverlayPositionXAndYYCoordinateTextbox.Text <> "" Then
-                .ImageOverlayPositionY = Convert.ToInt32(Me.uiOverlayPositionXAndYYCoordinateTextbox.Text, _
-                                                                              System.Globalization.CultureInfo.InvariantCulture)
+                If Integer.TryParse(Me.uiOverlayPositionXAndYYCoordinateTextbox.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, theParsedValue) Then .ImageOverlayPositionY = theParsedValue
             Else
                 .ImageOverlayPositionY = -1
             End If
@@ -487,15 +492,13 @@ Friend Class ImageOverlayOptionsControl
             End If
 
             If Me.uiOverlayPositionFixedOffsetXOffsetTextbox.Text <> "" Then
-                .ImageOverlayPositionOffsetX = Convert.ToInt32(Me.uiOverlayPositionFixedOffsetXOffsetTextbox.Text, _
-                                                                        System.Globalization.CultureInfo.InvariantCulture)
+                If Integer.TryParse(Me.uiOverlayPositionFixedOffsetXOffsetTextbox.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, theParsedValue) Then .ImageOverlayPositionOffsetX = theParsedValue
             Else
                 .ImageOverlayPositionOffsetX = -1
             End If
 
             If Me.uiOverlayPositionFixedOffsetYOffsetTextbox.Text <> "" Then
-                .ImageOverlayPositionOffsetY = Convert.ToInt32(Me.uiOverlayPositionFixedOffsetYOffsetTextbox.Text, _
-                                                                        System.Globalization.CultureInfo.InvariantCulture)
+                If Integer.TryParse(Me.uiOverlayPositionFixedOffsetYOffsetTextbox.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, theParsedValue) Then .ImageOverlayPositionOffsetY = theParsedValue
             Else
                 .ImageOverlayPositionOffsetY = -1
             End If
