@@ -67,6 +67,7 @@ Partial Friend Class MainForm
                 Call uiImageProcessorHelper.ProcessImage(e.TheImageFile.FullPath, uiImageProcessingProfile, False)
             Catch uiImageProcessorException As RennoRix.ImageProcessorException
                 MessageBox.Show(Me, My.Resources.Resource.MainForm_ImageCouldNotBeProcessed_Message, My.Resources.Resource.MainForm_ImageCouldNotBeProcessed_Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Call uiImageProcessorHelper.Dispose()
                 Return
             End Try
 
@@ -97,6 +98,7 @@ Partial Friend Class MainForm
             Call uiImageProcessor.Load(e.TheImageFile)
         Catch uiImageProcessorException As RennoRix.ImageProcessorException
             MessageBox.Show(Me, My.Resources.Resource.MainForm_ImageCouldNotBeLoaded_Message, My.Resources.Resource.MainForm_ImageCouldNotBeLoaded_Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Call uiImageProcessor.Dispose()
             Return
         End Try
 
@@ -380,6 +382,7 @@ Partial Friend Class MainForm
         uiBorderOptionsControl.ResourceControl()
         uiCroppingOptionsControl.ResourceControl()
         uiTextOptionsControl.ResourceControl()
+        uiImageOverlayOptionsControl.ResourceControl()
         uiSaveOptionsControl.ResourceControl()
         uiGoControl.ResourceControl()
     End Sub
@@ -470,6 +473,7 @@ Partial Friend Class MainForm
             .Multiselect = False
             .InitialDirectory = Helper.LastFolderForOpenedSavedProfile
             If .ShowDialog(Me) = Windows.Forms.DialogResult.Cancel Then
+                uiOpenFileDialog.Dispose()
                 Return
             Else
                 ' The folder is remembered only when a file was chosen.
