@@ -42,6 +42,7 @@ Partial Class MainForm
             saveDialog.InitialDirectory = Helper.LastFolderForOpenedSavedProfile
 
             If saveDialog.ShowDialog(Me) = Windows.Forms.DialogResult.Cancel Then
+                saveDialog.Dispose()
                 Return
             Else
                 ' The remembered folder is only updated when the user confirms the dialog.
@@ -110,6 +111,7 @@ Partial Class MainForm
             openDialog.InitialDirectory = Helper.LastFolderForOpenedSavedWindowLayout
 
             If openDialog.ShowDialog(Me) = Windows.Forms.DialogResult.Cancel Then
+                openDialog.Dispose()
                 Return
             Else
                 Helper.LastFolderForOpenedSavedWindowLayout = Path.GetDirectoryName(openDialog.FileName)
@@ -126,8 +128,13 @@ Partial Class MainForm
             ' misread where the comma is the decimal separator.
             Thread.CurrentThread.CurrentCulture = CultureInfo.InvariantCulture
 
-            uiMainRadDock.LoadFromXml(layoutFileName)
-            Thread.CurrentThread.CurrentCulture = currentCulturalInfo
+            Try
+                uiMainRadDock.LoadFromXml(layoutFileName)
+            Catch ex As Exception
+                MessageBox.Show(Me, ex.Message, My.Resources.Resource.MainForm_OpenWindowLayoutDialogTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Finally
+                Thread.CurrentThread.CurrentCulture = currentCulturalInfo
+            End Try
 
         Else
 
@@ -204,6 +211,7 @@ Partial Class MainForm
         saveDialog.InitialDirectory = Helper.LastFolderForOpenedSavedWindowLayout
 
         If saveDialog.ShowDialog(Me) = Windows.Forms.DialogResult.Cancel Then
+            saveDialog.Dispose()
             Return
         Else
             Helper.LastFolderForOpenedSavedWindowLayout = Path.GetDirectoryName(saveDialog.FileName)
@@ -218,8 +226,13 @@ Partial Class MainForm
         ' The layout is written under the invariant culture so the file can be loaded under any
         ' user locale. The caller's culture is put back straight after.
         Thread.CurrentThread.CurrentCulture = CultureInfo.InvariantCulture
-        uiMainRadDock.SaveToXml(layoutFileName)
-        Thread.CurrentThread.CurrentCulture = currentCulturalInfo
+        Try
+            uiMainRadDock.SaveToXml(layoutFileName)
+        Catch ex As Exception
+            MessageBox.Show(Me, ex.Message, My.Resources.Resource.MainForm_SaveWindowLayoutDialogTitle, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            Thread.CurrentThread.CurrentCulture = currentCulturalInfo
+        End Try
 
     End Sub
 
@@ -562,11 +575,17 @@ Partial Class MainForm
             ' This is set only after SaveToXml returns, so the method reports success only for a
             ' completed write.
             returnFlag = True
+        Catch ex As Exception
+            returnFlag = False
         Finally
             If Not layoutStream Is Nothing Then
-                layoutStream.Flush()
-                layoutStream.Close()
-                layoutStream.Dispose()
+                Try
+                    layoutStream.Flush()
+                    layoutStream.Close()
+                    layoutStream.Dispose()
+                Catch ex As Exception
+                    returnFlag = False
+                End Try
                 layoutStream = Nothing
             End If
         End Try
@@ -608,6 +627,8 @@ Partial Class MainForm
             Me.uiMainRadDock.LoadFromXml(layoutStream)
             ' This is set only once LoadFromXml has returned.
             returnFlag = True
+        Catch ex As Exception
+            returnFlag = False
         Finally
             If Not layoutStream Is Nothing Then
                 layoutStream.Flush()
@@ -662,6 +683,7 @@ Partial Class MainForm
         fileDialog.InitialDirectory = Helper.LastFolderForSavedScriptingExport
 
         If fileDialog.ShowDialog(Me) = Windows.Forms.DialogResult.Cancel Then
+            fileDialog.Dispose()
             Return
         Else
             Helper.LastFolderForSavedScriptingExport = System.IO.Path.GetDirectoryName(fileDialog.FileName)
@@ -692,13 +714,19 @@ Partial Class MainForm
             ' This is reached only when every path has been written.
             exportSuccess = True
 
+        Catch ex As Exception
+            exportSuccess = False
         Finally
             ' Closing the StreamWriter also closes the FileStream beneath it, so only the writer
             ' is released here.
             If Not fileWriter Is Nothing Then
-                fileWriter.Flush()
-                fileWriter.Close()
-                fileWriter.Dispose()
+                Try
+                    fileWriter.Flush()
+                    fileWriter.Close()
+                    fileWriter.Dispose()
+                Catch ex As Exception
+                    exportSuccess = False
+                End Try
             End If
         End Try
 
