@@ -40,6 +40,7 @@ Partial Friend Class MainForm
       .InitialDirectory = Helper.LastFolderForSavedScriptingExport
       If .ShowDialog(Me) = Windows.Forms.DialogResult.Cancel Then
         ' No Export file selected
+        saveFileDialog1.Dispose()
         Return
       End If
 
@@ -431,7 +432,14 @@ Partial Friend Class MainForm
       ' exception, and True is what shows the completion message below.
       saveError = True
 
+    Catch ex As IO.IOException
+      saveError = False
+    Catch ex As UnauthorizedAccessException
+      saveError = False
     Finally
+      ' Set regional back again.
+      Threading.Thread.CurrentThread.CurrentCulture = currentRegionalSettings
+
       ' Closing the writer also closes saveFileStream, so the stream is not closed separately.
       If streamWriter IsNot Nothing Then
         streamWriter.Flush()
@@ -439,9 +447,6 @@ Partial Friend Class MainForm
         streamWriter.Dispose()
       End If
     End Try
-
-    ' Set regional back again.
-    Threading.Thread.CurrentThread.CurrentCulture = currentRegionalSettings
 
     If saveError Then
       MessageBox.Show(Me,
