@@ -141,6 +141,8 @@ Class MeterForm
 
         If e.Cancelled Then
             MessageBox.Show(Me, My.Resources.Resource.MeterForm_UserCancelledImageProcessing_Message, My.Resources.Resource.MeterForm_UserCancelledImageProcessing_Title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        ElseIf e.Error IsNot Nothing Then
+            MessageBox.Show(Me, e.Error.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             ' Result is read only when not cancelled, because RunWorkerCompletedEventArgs.Result
             ' throws on a cancelled run.
