@@ -21,7 +21,7 @@ Friend Class Configuration
 
     ''' <summary>
     ''' OptionalField lets files written without this field still load. BinaryFormatter runs no
-    ''' constructor or initializer on load, so a missing field reads back as 0, not 1024.
+    ''' constructor or initializer on load, so the defaults are set again in SetDefaultWindowSize.
     ''' </summary>
     <OptionalField()> _
     Private _applicationMainWindowWidth As Integer = 1024
@@ -34,6 +34,12 @@ Friend Class Configuration
 
     <OptionalField()> _
     Private _applicationMainWindowLocationY As Integer = 0
+
+    <OnDeserializing()> _
+    Private Sub SetDefaultWindowSize(ByVal context As StreamingContext)
+        _applicationMainWindowWidth = 1024
+        _applicationMainWindowHeight = 700
+    End Sub
 
     Public Property SelectedLanguageToolKey() As String
         Get
@@ -143,15 +149,19 @@ Friend Class Configuration
         serializer = New BinaryFormatter()
         Dim result As Boolean = False
         Try
-            serializer.Serialize(fileStream, settings)
-            result = True
-        Catch ex As SerializationException
-        Finally
-            'release resources
-            fileStream.Flush()
-            fileStream.Close()
-            fileStream.Dispose()
-            fileStream = Nothing
+            Try
+                serializer.Serialize(fileStream, settings)
+                result = True
+            Catch ex As SerializationException
+            Finally
+                'release resources
+                fileStream.Flush()
+                fileStream.Close()
+                fileStream.Dispose()
+                fileStream = Nothing
+            End Try
+        Catch ex As IOException
+            result = False
         End Try
 
         System.Threading.Thread.CurrentThread.CurrentCulture = originalCurrentCulture
@@ -201,6 +211,7 @@ Friend Class Configuration
         Catch ex As SerializationException
 
         Finally
+            System.Threading.Thread.CurrentThread.CurrentCulture = originalCurrentCulture
             'release resources
             stream.Flush()
             stream.Close()
