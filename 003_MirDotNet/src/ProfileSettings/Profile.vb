@@ -122,14 +122,16 @@ Friend Class Profile
         System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.InvariantCulture
 
         Dim theStream As System.IO.Stream
+        Dim store As IsolatedStorageFile = Nothing
         Try
             If usingIsolatedStorage Then
-                Dim store As IsolatedStorageFile = IsolatedStorageFile.GetUserStoreForAssembly()
+                store = IsolatedStorageFile.GetUserStoreForAssembly()
                 theStream = New IsolatedStorageFileStream(fileName, IO.FileMode.Create, IO.FileAccess.Write, store)
             Else
                 theStream = New IO.FileStream(fileName, IO.FileMode.Create, IO.FileAccess.Write)
             End If
         Catch ex As Exception
+            If store IsNot Nothing Then store.Dispose()
             System.Threading.Thread.CurrentThread.CurrentCulture = currentThreadCulture
             Return False
         End Try
@@ -141,10 +143,12 @@ Friend Class Profile
             bSuccess = True
         Catch ex As SerializationException
         Finally
+            System.Threading.Thread.CurrentThread.CurrentCulture = currentThreadCulture
             theStream.Flush()
             theStream.Close()
             theStream.Dispose()
             theStream = Nothing
+            If store IsNot Nothing Then store.Dispose()
         End Try
 
         System.Threading.Thread.CurrentThread.CurrentCulture = currentThreadCulture
@@ -161,9 +165,10 @@ Friend Class Profile
         System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.InvariantCulture
 
         Dim theStream As System.IO.Stream
+        Dim store As IsolatedStorageFile = Nothing
         Try
             If usingIsolatedStorage Then
-                Dim store As IsolatedStorageFile = IsolatedStorageFile.GetUserStoreForAssembly()
+                store = IsolatedStorageFile.GetUserStoreForAssembly()
                 theStream = New IsolatedStorageFileStream(fileName, IO.FileMode.Open, IO.FileAccess.Read, store)
             Else
                 If (System.IO.File.Exists(fileName)) Then
@@ -174,6 +179,7 @@ Friend Class Profile
                 End If
             End If
         Catch ex As Exception
+            If store IsNot Nothing Then store.Dispose()
             System.Threading.Thread.CurrentThread.CurrentCulture = currentThreadCulture
             Return Nothing
         End Try
@@ -185,10 +191,12 @@ Friend Class Profile
             theResult = DirectCast(theFormatter.Deserialize(theStream), Profile)
         Catch ex As SerializationException
         Finally
+            System.Threading.Thread.CurrentThread.CurrentCulture = currentThreadCulture
             theStream.Flush()
             theStream.Close()
             theStream.Dispose()
             theStream = Nothing
+            If store IsNot Nothing Then store.Dispose()
         End Try
 
         System.Threading.Thread.CurrentThread.CurrentCulture = currentThreadCulture
