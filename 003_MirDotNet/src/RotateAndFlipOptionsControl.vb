@@ -19,10 +19,10 @@ Friend Class RotateAndFlipOptionsControl
 #Region "Handlers"
 
     ''' <summary>
-    ''' Only the two None buttons are wired here. Each toggle, on or off, raises SettingsChanged, so
-    ''' leaving None and returning to None both signal a change.
+    ''' Every rotate and flip button is wired here. Each toggle, on or off, raises SettingsChanged, so
+    ''' any change of selection in either group signals a change.
     ''' </summary>
-    Private Sub RotateAndFlipRadiobutton_ToggleStateChanged(ByVal sender As Object, ByVal args As Telerik.WinControls.UI.StateChangedEventArgs) Handles uiFlipNoneRadiobutton.ToggleStateChanged, uiRotationNoneRadiobutton.ToggleStateChanged
+    Private Sub RotateAndFlipRadiobutton_ToggleStateChanged(ByVal sender As Object, ByVal args As Telerik.WinControls.UI.StateChangedEventArgs) Handles uiFlipNoneRadiobutton.ToggleStateChanged, uiRotationNoneRadiobutton.ToggleStateChanged, uiFlipHorizontalRadiobutton.ToggleStateChanged, uiFlipVerticalRadiobutton.ToggleStateChanged, uiFlipHorizontalVerticalRadiobutton.ToggleStateChanged, uiRotationNinetyRadiobutton.ToggleStateChanged, uiRotationOneEightyRadiobutton.ToggleStateChanged, uiRotationTwoSeventyRadiobutton.ToggleStateChanged
         RaiseEvent SettingsChanged(Me, New System.EventArgs())
     End Sub
 
