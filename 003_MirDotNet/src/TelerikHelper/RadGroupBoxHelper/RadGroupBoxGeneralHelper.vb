@@ -47,8 +47,10 @@ Namespace TelerikHelper.RadGroupBoxHelper
             theHeight = theHeight + 13
 
             'get caption string width
-            Dim g As Graphics = theGroupBox.CreateGraphics()
-            Dim stringSize As SizeF = g.MeasureString(theGroupBox.Text, theGroupBox.Font)
+            Dim stringSize As SizeF
+            Using g As Graphics = theGroupBox.CreateGraphics()
+                stringSize = g.MeasureString(theGroupBox.Text, theGroupBox.Font)
+            End Using
             Dim captionWidth As Integer = CInt(stringSize.Width + 40.0F)
             ' The caption must fit, so it can set the width even with no children.
             If captionWidth > theWidth Then theWidth = captionWidth
