@@ -90,8 +90,8 @@ Friend Class TextOptionsControl
                 uiTextPositionXAndYXCoordinateTextbox.Enabled = False
                 uiTextPositionXAndYYCoordinateTextbox.Enabled = False
                 uiTextPositionFixedOffsetGroupbox.Enabled = True
-                uiTextPositionFixedOffsetXOffsetTextbox.Enabled = True
-                uiTextPositionFixedOffsetYOffsetTextbox.Enabled = True
+                uiTextPositionFixedOffsetXOffsetTextbox.Enabled = uiTextPositionFixedOffsetTopMiddleRadioButton.ToggleState <> Enumerations.ToggleState.On AndAlso uiTextPositionFixedOffsetMiddleMiddleRadioButton.ToggleState <> Enumerations.ToggleState.On AndAlso uiTextPositionFixedOffsetBottomMiddleRadioButton.ToggleState <> Enumerations.ToggleState.On
+                uiTextPositionFixedOffsetYOffsetTextbox.Enabled = uiTextPositionFixedOffsetMiddleLeftRadioButton.ToggleState <> Enumerations.ToggleState.On AndAlso uiTextPositionFixedOffsetMiddleMiddleRadioButton.ToggleState <> Enumerations.ToggleState.On AndAlso uiTextPositionFixedOffsetMiddleRightRadioButton.ToggleState <> Enumerations.ToggleState.On
         End Select
         RaiseEvent SettingsChanged(Me, New EventArgs)
     End Sub
@@ -384,15 +384,17 @@ Friend Class TextOptionsControl
         If uiTextPositionMethodFixedPostionWithOffsetRadiobutton.ToggleState = Enumerations.ToggleState.On Then textProfile.TextPositioning = ProcessingControlEnum.TextPositioningMethod.PositionWithOffset
 
         If uiTextPositionXAndYXCoordinateTextbox.Text <> "" Then
-            ' Text a user has typed is limited by MaxLength 4 to at most 9999, so Convert.ToInt32
-            ' cannot overflow on it. An empty box is saved as -1 instead of being converted.
-            textProfile.TextPositionX = Convert.ToInt32(uiTextPositionXAndYXCoordinateTextbox.Text, System.Globalization.CultureInfo.InvariantCulture)
+            ' Text that is not a whole number, such as pasted text, leaves the profile's value. An
+            ' empty box is saved as -1 instead of being converted.
+            Dim positionX As Integer
+            If Integer.TryParse(uiTextPositionXAndYXCoordinateTextbox.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, positionX) Then textProfile.TextPositionX = positionX
         Else
             textProfile.TextPositionX = -1
         End If
 
         If uiTextPositionXAndYYCoordinateTextbox.Text <> "" Then
-            textProfile.TextPositionY = Convert.ToInt32(uiTextPositionXAndYYCoordinateTextbox.Text, System.Globalization.CultureInfo.InvariantCulture)
+            Dim positionY As Integer
+            If Integer.TryParse(uiTextPositionXAndYYCoordinateTextbox.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, positionY) Then textProfile.TextPositionY = positionY
         Else
             textProfile.TextPositionY = -1
         End If
@@ -408,13 +410,15 @@ Friend Class TextOptionsControl
         If uiTextPositionFixedOffsetTopRightRadioButton.ToggleState = Enumerations.ToggleState.On Then textProfile.TextPosition = RennoRix.ImageProcessor.Position.TopRight
 
         If uiTextPositionFixedOffsetXOffsetTextbox.Text <> "" Then
-            textProfile.TextPositionOffsetX = Convert.ToInt32(uiTextPositionFixedOffsetXOffsetTextbox.Text, System.Globalization.CultureInfo.InvariantCulture)
+            Dim offsetX As Integer
+            If Integer.TryParse(uiTextPositionFixedOffsetXOffsetTextbox.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, offsetX) Then textProfile.TextPositionOffsetX = offsetX
         Else
             textProfile.TextPositionOffsetX = -1
         End If
 
         If uiTextPositionFixedOffsetYOffsetTextbox.Text <> "" Then
-            textProfile.TextPositionOffsetY = Convert.ToInt32(uiTextPositionFixedOffsetYOffsetTextbox.Text, System.Globalization.CultureInfo.InvariantCulture)
+            Dim offsetY As Integer
+            If Integer.TryParse(uiTextPositionFixedOffsetYOffsetTextbox.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, offsetY) Then textProfile.TextPositionOffsetY = offsetY
         Else
             textProfile.TextPositionOffsetY = -1
         End If
@@ -427,7 +431,8 @@ Friend Class TextOptionsControl
         ' An empty angle box is saved as 0, not -1 like the position boxes, so an empty angle
         ' loads back as "0".
         If uiTextOrientationRotateAngleTextBox.Text <> "" Then
-            textProfile.TextOrientationFreeAngle = Convert.ToInt32(uiTextOrientationRotateAngleTextBox.Text, System.Globalization.CultureInfo.InvariantCulture)
+            Dim freeAngle As Integer
+            If Integer.TryParse(uiTextOrientationRotateAngleTextBox.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, freeAngle) Then textProfile.TextOrientationFreeAngle = freeAngle
         Else
             textProfile.TextOrientationFreeAngle = 0
         End If
