@@ -119,6 +119,9 @@ Namespace Util.Mir2ProfileSettings
         Catch ex As IOException
             Thread.CurrentThread.CurrentCulture = ci
             Return Nothing
+        Catch
+            Thread.CurrentThread.CurrentCulture = ci
+            Throw
         End Try
         Dim bf As IFormatter = New BinaryFormatter
         Dim p As Profile = Nothing
@@ -130,10 +133,10 @@ Namespace Util.Mir2ProfileSettings
         Catch ex As SerializationException
             'workaround if predefined profile... select new profile
         Finally
+            Thread.CurrentThread.CurrentCulture = ci
             fs.Flush()
             fs.Close()
         End Try
-        Thread.CurrentThread.CurrentCulture = ci
         Return p
 
     End Function
