@@ -109,9 +109,12 @@ Friend Class ViewImageControl
     End Sub
 
     Public Sub UpdateControl()
-        ' Any earlier preview thread is asked to stop before a new one starts. Unlike
-        ' OptionsChanged, this does not wait for the old thread to end.
-        If _processingThread IsNot Nothing Then _processingThread.Abort()
+        ' Any earlier preview thread is asked to stop before a new one starts. As in
+        ' OptionsChanged, this waits for the old thread to end.
+        If _processingThread IsNot Nothing Then
+            _processingThread.Abort()
+            _processingThread.Join()
+        End If
         Helper.ForceOptimizedFullGarbageCollection()
 
         ' The preview runs off the UI thread, so every panel change below goes through the Display
@@ -149,7 +152,7 @@ Friend Class ViewImageControl
 
                             Try
                                 _processorHelper.ProcessImage(_theImageFile.FullPath, _theProfile, False)
-                                uiImagePictureBox.Image = _processorHelper.ProcessedImage
+                                Me.SetPreviewImage(_processorHelper.ProcessedImage)
                                 Me.DisplayImagePanel()
                             Catch ex As ImageProcessorException
                                 Me.UpdateErrorPanelMessageErrorProcessing()
@@ -166,7 +169,7 @@ Friend Class ViewImageControl
                     Else
                         Try
                             _processor.Load(TheImageFile)
-                            uiImagePictureBox.Image = _processor.ProcessImage
+                            Me.SetPreviewImage(_processor.ProcessImage)
                             Me.DisplayImagePanel()
                         Catch ex As ImageProcessorException
                             Me.UpdateErrorPanelMessageErrorProcessing()
@@ -175,14 +178,29 @@ Friend Class ViewImageControl
                     End If
             End Select
         Catch ex As Exception
-            ' Every other exception ends the preview quietly, leaving the last panel shown. A
-            ' ThreadAbortException from Abort is caught here too, but the runtime raises it again
+            ' Every other exception ends the preview on the error panel. A ThreadAbortException
+            ' from Abort is caught here too, shows nothing, and the runtime raises it again
             ' at the end of this block.
+            If Not TypeOf ex Is ThreadAbortException Then
+                Try
+                    Me.UpdateErrorPanelMessageErrorProcessing()
+                    Me.DisplayErrorPanel()
+                Catch
+                End Try
+            End If
             Helper.ForceOptimizedFullGarbageCollection()
         End Try
     End Sub
 
 #Region "Helpers"
+    Private Sub SetPreviewImage(ByVal theImage As Image)
+        If Me.uiImagePictureBox.InvokeRequired Then
+            Me.Invoke(New Action(Of Image)(AddressOf SetPreviewImage), theImage)
+        Else
+            Me.uiImagePictureBox.Image = theImage
+        End If
+    End Sub
+
     Private Delegate Sub UpdateErrorPanel()
     Private Sub UpdateErrorPanelMessageErrorSettings()
         If Me.uiErrorLabel.InvokeRequired Then
