@@ -75,12 +75,16 @@ Public Class MainWindowTests
         Return String.Join(" ", _form.uiImageFilesControl.SelectedImageFiles.Select(Function(f) f.Name).OrderBy(Function(n) n))
     End Function
 
-    Private Shared Function Shown(view As ViewImageControl) As Size
+    Private Shared Sub Settle(view As ViewImageControl)
         Dim worker = CType(GetType(ViewImageControl).GetField("_processingThread", Flags).GetValue(view), Thread)
         While worker IsNot Nothing AndAlso worker.IsAlive
             Application.DoEvents()
         End While
         Application.DoEvents()
+    End Sub
+
+    Private Shared Function Shown(view As ViewImageControl) As Size
+        Settle(view)
         Assert.True(view.uiImagePanel.Visible)
         Return view.uiImagePictureBox.Image.Size
     End Function
@@ -126,6 +130,10 @@ Public Class MainWindowTests
         Assert.True(_form.uiProcessedViewImageControl.uiOptionsChangedPanel.Visible)
         GetType(Control).GetMethod("OnClick", Flags).Invoke(_form.uiProcessedViewImageControl.uiOptionsChangedClickToRefreshLinkLabel, {EventArgs.Empty})
         Assert.Equal(New Size(100, 75), Shown(_form.uiProcessedViewImageControl))
+        ' Pasted text that is not a number shows the settings error in the preview.
+        _form.uiResizingOptionsControl.uiSizePercentageTextbox.Text = "2x"
+        Settle(_form.uiProcessedViewImageControl)
+        Assert.True(_form.uiProcessedViewImageControl.uiErrorPanel.Visible)
     End Sub
 
     <Fact>

@@ -289,28 +289,29 @@ Partial Friend Class BorderOptionsControl
                 .BorderTypeOption = ProcessingControlEnum.BorderOption.Two
             End If
 
+            Dim theParsedValue As Integer
             If uiSizeBottomTextbox.Text <> "" Then
-                ' Convert.ToInt32 throws FormatException for text that is not an integer. Only an
+                ' Text that is not an integer, such as pasted text, leaves the profile's value. Only an
                 ' empty box is turned into -1. MaxLength of 3 limits typed entries to at most 999.
-                .BorderOneBottom = Convert.ToInt32(uiSizeBottomTextbox.Text, System.Globalization.CultureInfo.InvariantCulture)
+                If Integer.TryParse(uiSizeBottomTextbox.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, theParsedValue) Then .BorderOneBottom = theParsedValue
             Else
                 ' -1 is used to represent a side without a border, but setting to blank in the textbox, so set here
                 .BorderOneBottom = -1
             End If
             If uiSizeLeftTextbox.Text <> "" Then
-                .BorderOneLeft = Convert.ToInt32(uiSizeLeftTextbox.Text, System.Globalization.CultureInfo.InvariantCulture)
+                If Integer.TryParse(uiSizeLeftTextbox.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, theParsedValue) Then .BorderOneLeft = theParsedValue
             Else
                 ' -1 is used to represent a side without a border, but setting to blank in the textbox, so set here
                 .BorderOneLeft = -1
             End If
             If uiSizeRightTextbox.Text <> "" Then
-                .BorderOneRight = Convert.ToInt32(uiSizeRightTextbox.Text, System.Globalization.CultureInfo.InvariantCulture)
+                If Integer.TryParse(uiSizeRightTextbox.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, theParsedValue) Then .BorderOneRight = theParsedValue
             Else
                 ' -1 is used to represent a side without a border, but setting to blank in the textbox, so set here
                 .BorderOneRight = -1
             End If
             If uiSizeTopTextbox.Text <> "" Then
-                .BorderOneTop = Convert.ToInt32(uiSizeTopTextbox.Text, System.Globalization.CultureInfo.InvariantCulture)
+                If Integer.TryParse(uiSizeTopTextbox.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, theParsedValue) Then .BorderOneTop = theParsedValue
             Else
                 ' -1 is used to represent a side without a border, but setting to blank in the textbox, so set here
                 .BorderOneTop = -1

@@ -219,10 +219,11 @@ Friend Class CroppingOptionsControl
         With theProfile
             theSizingProfile = .Crop
 
+            Dim theParsedValue As Integer
             If uiAreaHeightTextbox.Text <> "" Then
                 ' Keys are limited to digits and MaxLength is 4, so typed values stay within 0 to
-                ' 9999 and fit in Int32.
-                theSizingProfile.CropHeight = Convert.ToInt32(uiAreaHeightTextbox.Text, System.Globalization.CultureInfo.InvariantCulture)
+                ' 9999 and fit in Int32. Pasted text that is not a number leaves the profile's value.
+                If Integer.TryParse(uiAreaHeightTextbox.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, theParsedValue) Then theSizingProfile.CropHeight = theParsedValue
             Else
                 ' -1 means the box was left empty; LoadSettingsFromProfile turns any negative
                 ' value back into an empty box.
@@ -230,19 +231,19 @@ Friend Class CroppingOptionsControl
             End If
 
             If uiAreaWidthTextbox.Text <> "" Then
-                theSizingProfile.CropWidth = Convert.ToInt32(uiAreaWidthTextbox.Text, System.Globalization.CultureInfo.InvariantCulture)
+                If Integer.TryParse(uiAreaWidthTextbox.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, theParsedValue) Then theSizingProfile.CropWidth = theParsedValue
             Else
                 theSizingProfile.CropWidth = -1
             End If
 
             If uiAreaXCoordinateTextbox.Text <> "" Then
-                theSizingProfile.CropXCoordinate = Convert.ToInt32(uiAreaXCoordinateTextbox.Text, System.Globalization.CultureInfo.InvariantCulture)
+                If Integer.TryParse(uiAreaXCoordinateTextbox.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, theParsedValue) Then theSizingProfile.CropXCoordinate = theParsedValue
             Else
                 theSizingProfile.CropXCoordinate = -1
             End If
 
             If uiAreaYCoordinateTextbox.Text <> "" Then
-                theSizingProfile.CropYCoordinate = Convert.ToInt32(uiAreaYCoordinateTextbox.Text, System.Globalization.CultureInfo.InvariantCulture)
+                If Integer.TryParse(uiAreaYCoordinateTextbox.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, theParsedValue) Then theSizingProfile.CropYCoordinate = theParsedValue
             Else
                 theSizingProfile.CropYCoordinate = -1
             End If

@@ -192,27 +192,29 @@ Friend Class ResizingOptionsControl
 
 			' An empty box is stored as -1, the marker that the load turns back into an empty
 			' box. The MaxLength of 4 keeps typed values at 9999 or less, and 999 for the
-			' percentage box.
+			' percentage box. Text that is not a whole number, such as pasted text, leaves the
+			' profile's value.
+			Dim theParsedValue As Integer
 			If (uiSizeDimensionTextbox.Text <> "") Then
-				.ResizeDimension = Convert.ToInt32(uiSizeDimensionTextbox.Text, Globalization.CultureInfo.InvariantCulture)
+				If Integer.TryParse(uiSizeDimensionTextbox.Text, Globalization.NumberStyles.Integer, Globalization.CultureInfo.InvariantCulture, theParsedValue) Then .ResizeDimension = theParsedValue
 			Else
 				.ResizeDimension = -1
 			End If
 
 			If (uiSizeHeightTextbox.Text <> "") Then
-				.ResizeHeight = Convert.ToInt32(uiSizeHeightTextbox.Text, Globalization.CultureInfo.InvariantCulture)
+				If Integer.TryParse(uiSizeHeightTextbox.Text, Globalization.NumberStyles.Integer, Globalization.CultureInfo.InvariantCulture, theParsedValue) Then .ResizeHeight = theParsedValue
 			Else
 				.ResizeHeight = -1
 			End If
 
 			If (uiSizePercentageTextbox.Text <> "") Then
-				.ResizePercentage = Convert.ToInt32(uiSizePercentageTextbox.Text, Globalization.CultureInfo.InvariantCulture)
+				If Integer.TryParse(uiSizePercentageTextbox.Text, Globalization.NumberStyles.Integer, Globalization.CultureInfo.InvariantCulture, theParsedValue) Then .ResizePercentage = theParsedValue
 			Else
 				.ResizePercentage = -1
 			End If
 
 			If (uiSizeWidthTextbox.Text <> "") Then
-				.ResizeWidth = Convert.ToInt32(uiSizeWidthTextbox.Text, Globalization.CultureInfo.InvariantCulture)
+				If Integer.TryParse(uiSizeWidthTextbox.Text, Globalization.NumberStyles.Integer, Globalization.CultureInfo.InvariantCulture, theParsedValue) Then .ResizeWidth = theParsedValue
 			Else
 				.ResizeWidth = -1
 			End If

@@ -310,10 +310,11 @@ Friend Class SaveOptionsControl
                 .SaveResolutionMethod = ProcessingControlEnum.ResolutionMethod.ManuallySet
             End If
             ' An empty box is stored as -1, which LoadSettingsFromProfile turns back into an empty
-            ' box. Other text goes through Convert.ToInt32, which throws on anything that is not a
-            ' whole number. MaxLength is 4, so the largest value is 9999 and cannot overflow.
+            ' box. Text that is not a whole number, such as pasted text, leaves the profile's value.
+            ' MaxLength is 4, so the largest value is 9999 and cannot overflow.
             If Me.uiResolutionDpiTextbox.Text <> "" Then
-                .SaveResolution = Convert.ToInt32(Me.uiResolutionDpiTextbox.Text, System.Globalization.CultureInfo.InvariantCulture)
+                Dim theResolution As Integer
+                If Integer.TryParse(Me.uiResolutionDpiTextbox.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, theResolution) Then .SaveResolution = theResolution
             Else
                 .SaveResolution = -1
             End If
