@@ -105,8 +105,8 @@ Public Class MainWindowTests
         Assert.Equal("a.png", Listed())
         Answering(Nothing, Sub() Raise(selectImages, "uiScanForImagesButton_Click"))
         Assert.Equal("a.png a.png c.bmp d.gif", Listed())
-        ' A dropped folder gives its own images, not those of its sub-folders.
-        Drop(Path.Combine(_folder, "sub"), Path.Combine(_folder, "notes.txt"), Path.Combine(_folder, "sub", "deeper", "d.gif"))
+        ' A dropped folder gives its own images, not those of its sub-folders; a path that is gone is passed over.
+        Drop(Path.Combine(_folder, "sub"), Path.Combine(_folder, "notes.txt"), Path.Combine(_folder, "gone.png"), Path.Combine(_folder, "sub", "deeper", "d.gif"))
         Assert.Equal("a.png a.png c.bmp c.bmp d.gif d.gif", Listed())
 
         Dim grid = _form.uiImageFilesControl.uiImageFileRadGridView

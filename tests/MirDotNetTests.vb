@@ -38,6 +38,12 @@ Public Class MirDotNetTests
             Assert.InRange(crop.Width, Math.Floor(100 * scale) - 1, Math.Ceiling(100 * scale) + 1)
             Assert.InRange(crop.Height, Math.Floor(50 * scale) - 1, Math.Ceiling(50 * scale) + 1)
             Assert.Equal(crop.Width.ToString(), form.uiAreaWidthTextbox.Text)
+            ' A drag past the left edge keeps only the part on the image.
+            Mouse(box, "OnMouseDown", 110, 70)
+            Mouse(box, "OnMouseUp", -40, 20)
+            crop = form.CropRectangle
+            Assert.Equal(0, crop.X)
+            Assert.InRange(crop.Width, Math.Floor(110 * scale) - 1, Math.Ceiling(110 * scale) + 1)
         End Using
     End Sub
 

@@ -32,7 +32,7 @@ Public Class StartTests
         Assert.Equal(5, parser.MaximumParallelImages.Value)
         Assert.True(parser.SilentScripting)
         Assert.Equal("run.log", parser.LogFile)
-        parser = Parse("/multicore=yes", "/maxparallel=0", "/maxparallel=many")
+        parser = Parse("/multicore=yes", "/maxparallel=0", "/maxparallel=many", "/maxparallel=99999999999")
         Assert.False(parser.ResetDefaultSettings)
         Assert.False(parser.ForceEnableMultiCoreCpuProcessing.HasValue)
         Assert.False(parser.MaximumParallelImages.HasValue)

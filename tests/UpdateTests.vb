@@ -35,6 +35,38 @@ Public Class UpdateTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ADownloadWithItsHeaderInPiecesAndCutShortIsNotReportedAsComplete()
+        Dim listener As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim port As Integer = CType(listener.LocalEndpoint, IPEndPoint).Port
+        ' The HEAD reply is whole; the GET reply's header comes in two pieces and its body stops at 10 of the 100 bytes promised.
+        Dim replies = New String()() {New String() {"HTTP/1.1 200 OK" & vbCrLf & "Content-Length: 100" & vbCrLf & vbCrLf},
+                                      New String() {"HTTP/1.1 200 OK" & vbCrLf, "Content-Length: 100" & vbCrLf & vbCrLf & "0123456789"}}
+        Threading.Tasks.Task.Run(Sub()
+                                     For Each pieces In replies
+                                         Using client = listener.AcceptTcpClient()
+                                             client.GetStream().Read(New Byte(1023) {}, 0, 1024)
+                                             For Each piece In pieces
+                                                 client.GetStream().Write(Encoding.ASCII.GetBytes(piece), 0, piece.Length)
+                                                 Threading.Thread.Sleep(200)
+                                             Next
+                                         End Using
+                                     Next
+                                 End Sub)
+        Dim target As String = Path.GetTempFileName()
+        Try
+            Dim downloader As New FileDownloader With {.UseProxy = True, .ProxyAddress = IPAddress.Loopback.ToString(), .ProxyPort = port}
+            downloader.DownloadUrl = "http://" & IPAddress.Loopback.ToString() & "/MirDotNet-1.0.0.1.zip"
+            Dim download = Threading.Tasks.Task.Run(Function() downloader.DoDownload(target))
+            Assert.True(download.Wait(20000))
+            Assert.False(download.Result)
+        Finally
+            listener.Stop()
+            IO.File.Delete(target)
+        End Try
+    End Sub
+
     ' Serves one file (HEAD and GET) on a free loopback port; anything else is 404.
     Private Shared Function StartServer(ByVal name As String, ByVal content As Byte(), ByRef port As Integer) As HttpListener
         Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
