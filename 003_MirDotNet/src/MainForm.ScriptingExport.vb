@@ -403,7 +403,7 @@ Partial Friend Class MainForm
 
     Dim saveFileStream As IO.FileStream = Nothing
     Dim streamWriter As IO.StreamWriter = Nothing
-    Dim saveError As Boolean = False
+    Dim saveSuccess As Boolean = False
     Try
       ' FileMode.Create replaces any existing file of the same name.
       saveFileStream = New IO.FileStream(exportFileName, IO.FileMode.Create, IO.FileAccess.Write)
@@ -428,14 +428,14 @@ Partial Friend Class MainForm
         streamWriter.WriteLine(line)
       Next
 
-      ' saveError becomes True only after all four sections have been written without an
+      ' saveSuccess becomes True only after all four sections have been written without an
       ' exception, and True is what shows the completion message below.
-      saveError = True
+      saveSuccess = True
 
     Catch ex As IO.IOException
-      saveError = False
+      saveSuccess = False
     Catch ex As UnauthorizedAccessException
-      saveError = False
+      saveSuccess = False
     Finally
       ' Set regional back again.
       Threading.Thread.CurrentThread.CurrentCulture = currentRegionalSettings
@@ -448,7 +448,7 @@ Partial Friend Class MainForm
       End If
     End Try
 
-    If saveError Then
+    If saveSuccess Then
       MessageBox.Show(Me,
                       My.Resources.Resource.zm4MainForm_ExportComplete_Message,
                       My.Resources.Resource.zm4MainForm_ExportComplete_Title,
