@@ -219,7 +219,6 @@ Friend Class Configuration
             stream = Nothing
         End Try
 
-        System.Threading.Thread.CurrentThread.CurrentCulture = originalCurrentCulture
         Return settings
     End Function
 

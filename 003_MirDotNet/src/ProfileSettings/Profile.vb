@@ -151,7 +151,6 @@ Friend Class Profile
             If store IsNot Nothing Then store.Dispose()
         End Try
 
-        System.Threading.Thread.CurrentThread.CurrentCulture = currentThreadCulture
         Return bSuccess
     End Function
 
@@ -199,7 +198,6 @@ Friend Class Profile
             If store IsNot Nothing Then store.Dispose()
         End Try
 
-        System.Threading.Thread.CurrentThread.CurrentCulture = currentThreadCulture
         Return theResult
     End Function
 
