@@ -52,7 +52,7 @@ Public Class MainWindowTests
                                        Dim dialog = f.GetType().GetField("owner", Flags).GetValue(f)
                                        If TypeOf dialog Is FolderBrowserDialog Then
                                            dialog.GetType().GetMethod("OnClickOKButton", Flags).Invoke(dialog, {Nothing, EventArgs.Empty})
-                                       Else
+                                       ElseIf ProfileTests.ThumbnailsStopped(dialog) Then
                                            CType(GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(dialog), ComboBox).Text = typed
                                            GetType(FileDialog).GetMethod("OnClickOpenSaveButton", Flags).Invoke(dialog, {Nothing, EventArgs.Empty})
                                        End If

@@ -87,6 +87,7 @@ Public Class ProfileTests
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f.GetType().Name = "DialogForm" Then
                 Dim dialog = f.GetType().GetField("owner", Flags).GetValue(f)
+                If Not ThumbnailsStopped(dialog) Then Continue For
                 CType(GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(dialog), ComboBox).Text = CType(timer, Timer).Tag
                 f.BeginInvoke(Sub() GetType(FileDialog).GetMethod("OnClickOpenSaveButton", Flags).Invoke(dialog, {Nothing, EventArgs.Empty}))
             ElseIf f.GetType().Name = "MessageBoxForm" Then
@@ -94,6 +95,16 @@ Public Class ProfileTests
             End If
         Next
     End Sub
+
+    ' Mono's file dialog, when it closes, waits for its thumbnail thread while that thread waits for this
+    ' one: the thumbnails are stopped from another thread, and the dialog is answered on a later tick.
+    Friend Shared Function ThumbnailsStopped(dialog As Object) As Boolean
+        Dim view = GetType(FileDialog).GetField("mwfFileView", Flags).GetValue(dialog)
+        Dim creator = view.GetType().GetField("thumbCreator", Flags).GetValue(view)
+        If creator Is Nothing OrElse CBool(creator.GetType().GetField("stopped", Flags).GetValue(creator)) Then Return True
+        Threading.ThreadPool.QueueUserWorkItem(Sub(c) c.GetType().GetMethod("Stop").Invoke(c, Nothing), creator)
+        Return False
+    End Function
 
     Private Function InFolder(name As String) As String
         Return Path.Combine(_folder, name)
@@ -111,6 +122,10 @@ Public Class ProfileTests
         Dim form = OpenWindow()
         Run(form, "OpenImageProcessingProfile", first)
         Assert.Equal(Flatten(saved), Flatten(Run(form, "CreateProfileFromImageSettingControls")))
+        ' Text that is not a number, left in a Border Two box when One Border is chosen, is saved as the default 0.
+        form.uiBorderOptionsControl.uiSizeTopTextbox2.Text = "2x"
+        form.uiBorderOptionsControl.uiBorderOptionsOneBorderRadiobutton.ToggleState = Telerik.WinControls.Enumerations.ToggleState.On
+        saved.Border.BorderTypeOption = BorderOption.One : saved.Border.BorderTwoTop = 0
         Run(form, "SaveImageProcessingProfile", again, {True})
         form.Dispose()
         Assert.Equal(Flatten(saved), Flatten(Profile.LoadProfile(again & ".mir4p", False)))
@@ -164,6 +179,20 @@ Public Class ProfileTests
             String.Join(" ", p.Resizing.ResizeMethod, p.Resizing.ResizeWidth, p.RotateFlip.RotateMethod, p.Border.BorderOneTop, p.Border.BorderOneFill.ColorOne.ToArgb(),
             p.Text.TextFontSetting.FontName, p.Text.TextPosition, p.Save.SaveOutputFolderMethod,
             String.Join(" ", p.Processing.ProcessingOptions.Cast(Of ProcessingOption).Select(Function(o) o.ProcessingOptionType.ToString() & If(o.ProcessingOptionTicked, "+", "-")))))
+    End Sub
+
+    ' A profile file, current or old, that holds a type no profile holds is not read.
+    <Fact>
+    Public Sub AProfileHoldingAnotherTypeIsNotRead()
+        Dim current As New Profile, mirp As New Old.Profile
+        CType(current.Processing.ProcessingOptions, IList).Add(New Version(1, 2))
+        CType(mirp.Processing.ProcessingOptions, IList).Add(New Version(1, 2))
+        Profile.SaveProfile(InFolder("other.mir4p"), False, current)
+        Using s As New FileStream(InFolder("other.mirp"), FileMode.Create)
+            Call New BinaryFormatter With {.Binder = New OldProgramNames}.Serialize(s, mirp)
+        End Using
+        Assert.Null(Profile.LoadProfile(InFolder("other.mir4p"), False))
+        Assert.Null(Old.Profile.LoadProfile(InFolder("other.mirp")))
     End Sub
 
     <Fact>

@@ -95,6 +95,12 @@ Public Class RennoRixTests
             Assert.True(DarkArea(literal).Width > 20)
             Assert.Equal(DarkArea(literal), DarkArea(fromFlags))
             fromFlags.SaveJpeg(Path.Combine(_folder, "out.jpg"), 90, True)
+            ' A picture that only FreeImage loads, next on the same processor, has no EXIF: no text is drawn.
+            Configuration.UsingFreeImageLibrary = True
+            Using white = Open(plain) : white.Save(Path.Combine(_folder, "next.tga"), Fmt.Targa) : End Using
+            fromFlags.Load(Path.Combine(_folder, "next.tga"))
+            fromFlags.AddText("$(Make)", font, New Fill(), ImageProcessor.Orientation.Horizontal, New Point(2, 2))
+            Assert.True(DarkArea(fromFlags).Width < 0)
         End Using
     End Sub
 
@@ -230,7 +236,7 @@ Public Class RennoRixTests
             processor.SetResolution(300)
             Assert.Equal(300.0F, processor.ProcessImage.HorizontalResolution)
             processor.SetResolution(100, ImageProcessor.ResolutionMeasurement.DotsPerCentimeter)
-            Assert.Equal(39.37, CDbl(processor.ProcessImage.VerticalResolution), 2)
+            Assert.Equal(254.0, CDbl(processor.ProcessImage.VerticalResolution), 2)
             processor.SetResolutionToOriginal()
             Assert.Equal(original, processor.ProcessImage.HorizontalResolution)
         End Using
@@ -256,6 +262,23 @@ Public Class RennoRixTests
             processor.SaveJpegWithTargetSize(target, targetKiloBytes, False)
             Dim size As Long = New FileInfo(target).Length
             Assert.InRange(size, New FileInfo(low).Length, CLng((targetKiloBytes + 0.5) * 1024))
+            ' It is the highest quality that fits: one more is over the target.
+            Dim probe As String = Path.Combine(_folder, "probe.jpg"), chosen As Integer = 0
+            For quality = 1 To 100
+                processor.SaveJpeg(probe, quality, False)
+                If IO.File.ReadAllBytes(probe).SequenceEqual(IO.File.ReadAllBytes(target)) Then chosen = quality
+            Next
+            processor.SaveJpeg(probe, chosen + 1, False)
+            Assert.True(Convert.ToInt32(New FileInfo(probe).Length / 1024) > targetKiloBytes)
+        End Using
+        ' A turned JPEG saved at quality 100 onto itself is written.
+        Dim turned As String = MakeFile("turned.jpg")
+        Using processor = Open(turned)
+            processor.FlipRotate(ImageProcessor.Flip.None, ImageProcessor.Rotation.NinetyDegrees)
+            processor.SaveJpeg(turned, 100, False)
+        End Using
+        Using saved = Open(turned)
+            Assert.Equal(New Size(40, 60), saved.ProcessImage.Size)
         End Using
     End Sub
 

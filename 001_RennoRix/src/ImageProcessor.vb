@@ -213,6 +213,7 @@ Public Class ImageProcessor
                     _processImage = loadedBitmap
                 Else
                     'Use FreeImage load
+                    _processImageHasPropertyItems = False
                     If _processImageFile.Format.FreeImageCanLoad = True And Configuration.UsingFreeImageLibrary Then
                         'Load method test using library manager
                         Try
@@ -341,10 +342,9 @@ Public Class ImageProcessor
             Dim qualityMiddleOld As Integer = 0
             Dim qualityMiddleSize As Integer = Nothing
             ' Each round takes the middle of the range with Convert.ToInt32, which rounds .5 to
-            ' even, so 1 and 100 give 50. qualityMiddleOld starts at 0, so the first round never
-            ' ends the loop. The loop stops once qualityMinimum is the same after two rounds in a
-            ' row. Example: if 50 fits, the minimum becomes 50. If 75 then overshoots, the maximum
-            ' becomes 75 while the minimum stays 50, so the loop ends and 50 is saved.
+            ' even, so 1 and 100 give 50. qualityMinimum always fits and qualityMaximum always
+            ' overshoots, so the loop stops when they are next to each other and qualityMinimum,
+            ' the highest quality that fits, is saved.
             Do
                 qualityMiddle = Convert.ToInt32((qualityMinimum + qualityMaximum) / 2)
                 qualityMiddleSize = SaveAsJpegReturnFileSizeInKiloBytes(imageFileName, qualityMiddle, writePropertyItems)
@@ -353,8 +353,8 @@ Public Class ImageProcessor
                 Else
                     qualityMinimum = qualityMiddle
                 End If
-                If qualityMiddleOld = qualityMinimum Then Exit Do
                 qualityMiddleOld = qualityMinimum
+                If qualityMaximum - qualityMinimum <= 1 Then Exit Do
             Loop While 1 = 1
             'Save final optimised image
             SaveJpeg(imageFileName, qualityMiddleOld, writePropertyItems)
@@ -1144,7 +1144,7 @@ Public Class ImageProcessor
 
     ''' <summary>
     ''' Combines one rotation and one flip into a single RotateFlipType, with rotations turning
-    ''' clockwise. Only the cases that include a flip set the changed flag.
+    ''' clockwise. Every case that turns or flips the image sets the changed flag.
     ''' </summary>
     Public Sub FlipRotate(ByVal flipMethod As Flip, ByVal rotateMethod As Rotation)
         If _processImage Is Nothing Then
@@ -1162,7 +1162,7 @@ Public Class ImageProcessor
                     End Select
                 Case Rotation.NinetyDegrees
                     Select Case flipMethod
-                        Case Flip.None : flipRotateMethod = RotateFlipType.Rotate90FlipNone
+                        Case Flip.None : flipRotateMethod = RotateFlipType.Rotate90FlipNone : _processImageHasChangedDuringProcessing = True
                         Case Flip.Horizontal : flipRotateMethod = RotateFlipType.Rotate90FlipX : _processImageHasChangedDuringProcessing = True
                         ' A horizontal plus a vertical flip equals a 180 degree turn, so 90
                         ' degrees with both flips is a plain 270 rotation. Likewise 270 with both
@@ -1174,14 +1174,14 @@ Public Class ImageProcessor
                     End Select
                 Case Rotation.OneEightyDegrees
                     Select Case flipMethod
-                        Case Flip.None : flipRotateMethod = RotateFlipType.Rotate180FlipNone
+                        Case Flip.None : flipRotateMethod = RotateFlipType.Rotate180FlipNone : _processImageHasChangedDuringProcessing = True
                         Case Flip.Horizontal : flipRotateMethod = RotateFlipType.Rotate180FlipX : _processImageHasChangedDuringProcessing = True
                         Case Flip.HorizontalAndVertical : flipRotateMethod = RotateFlipType.Rotate180FlipXY : _processImageHasChangedDuringProcessing = True
                         Case Flip.Vertical : flipRotateMethod = RotateFlipType.Rotate180FlipY : _processImageHasChangedDuringProcessing = True
                     End Select
                 Case Rotation.TwoSeventyDegrees
                     Select Case flipMethod
-                        Case Flip.None : flipRotateMethod = RotateFlipType.Rotate270FlipNone
+                        Case Flip.None : flipRotateMethod = RotateFlipType.Rotate270FlipNone : _processImageHasChangedDuringProcessing = True
                         Case Flip.Horizontal : flipRotateMethod = RotateFlipType.Rotate270FlipX : _processImageHasChangedDuringProcessing = True
                         Case Flip.HorizontalAndVertical : flipRotateMethod = RotateFlipType.Rotate90FlipNone : _processImageHasChangedDuringProcessing = True
                         Case Flip.Vertical : flipRotateMethod = RotateFlipType.Rotate90FlipX : _processImageHasChangedDuringProcessing = True
@@ -1417,7 +1417,7 @@ Public Class ImageProcessor
         Try
             Dim theResolution As Single = resolution
             If measurement = ResolutionMeasurement.DotsPerCentimeter Then
-                theResolution = Convert.ToSingle(theResolution * 0.393700787)
+                theResolution = Convert.ToSingle(theResolution * 2.54)
             End If
             DirectCast(_processImage, Bitmap).SetResolution(theResolution, theResolution)
             If _processImageOriginalResolution <> theResolution Then

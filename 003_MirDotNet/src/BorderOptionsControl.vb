@@ -320,27 +320,28 @@ Partial Friend Class BorderOptionsControl
             .BorderOneFill = _borderFill
 
             ' Border Two sizes and fill are written whatever the border option. A profile keeps
-            ' them while One Border is selected.
+            ' them while One Border is selected, and text that is not an integer leaves the
+            ' profile's value, as for Border One.
             If uiSizeBottomTextbox2.Text <> "" Then
-                .BorderTwoBottom = Convert.ToInt32(uiSizeBottomTextbox2.Text, System.Globalization.CultureInfo.InvariantCulture)
+                If Integer.TryParse(uiSizeBottomTextbox2.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, theParsedValue) Then .BorderTwoBottom = theParsedValue
             Else
                 ' -1 is used to represent a side without a border, but setting to blank in the textbox, so set here
                 .BorderTwoBottom = -1
             End If
             If uiSizeLeftTextbox2.Text <> "" Then
-                .BorderTwoLeft = Convert.ToInt32(uiSizeLeftTextbox2.Text, System.Globalization.CultureInfo.InvariantCulture)
+                If Integer.TryParse(uiSizeLeftTextbox2.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, theParsedValue) Then .BorderTwoLeft = theParsedValue
             Else
                 ' -1 is used to represent a side without a border, but setting to blank in the textbox, so set here
                 .BorderTwoLeft = -1
             End If
             If uiSizeRightTextbox2.Text <> "" Then
-                .BorderTwoRight = Convert.ToInt32(uiSizeRightTextbox2.Text, System.Globalization.CultureInfo.InvariantCulture)
+                If Integer.TryParse(uiSizeRightTextbox2.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, theParsedValue) Then .BorderTwoRight = theParsedValue
             Else
                 ' -1 is used to represent a side without a border, but setting to blank in the textbox, so set here
                 .BorderTwoRight = -1
             End If
             If uiSizeTopTextbox2.Text <> "" Then
-                .BorderTwoTop = Convert.ToInt32(uiSizeTopTextbox2.Text, System.Globalization.CultureInfo.InvariantCulture)
+                If Integer.TryParse(uiSizeTopTextbox2.Text, System.Globalization.NumberStyles.Integer, System.Globalization.CultureInfo.InvariantCulture, theParsedValue) Then .BorderTwoTop = theParsedValue
             Else
                 ' -1 is used to represent a side without a border, but setting to blank in the textbox, so set here
                 .BorderTwoTop = -1

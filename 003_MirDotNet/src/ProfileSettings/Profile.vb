@@ -184,6 +184,8 @@ Friend Class Profile
         End Try
 
         Dim theFormatter As IFormatter = New BinaryFormatter()
+        'only the types of a profile may be read back from the file
+        theFormatter.Binder = New ProfileBinder()
         Dim theResult As Profile = Nothing
 
         Try
@@ -219,6 +221,35 @@ Friend Class Profile
 
         Return copy
     End Function
+
+    ''' <summary>
+    ''' Whether a type named in a profile file, old or current, is one of the framework types that
+    ''' profile fields hold. Only the simple assembly name is compared, so any version matches.
+    ''' </summary>
+    Friend Shared Function IsProfileFrameworkType(ByVal assemblyName As String, ByVal typeName As String) As Boolean
+        Dim profileFrameworkTypes As Type() = {GetType(Color), GetType(Drawing2D.HatchStyle), GetType(ArrayList)}
+        Return Array.Exists(profileFrameworkTypes, Function(t) t.FullName = typeName AndAlso t.Assembly.GetName().Name = assemblyName.Split(","c)(0).Trim())
+    End Function
+
+    ''' <summary>
+    ''' Limits which types the stored file may name when it is read back.
+    ''' </summary>
+    Private NotInheritable Class ProfileBinder
+        Inherits SerializationBinder
+
+        ''' <summary>
+        ''' Allows the types of this program and of RennoRix, and the profile framework types. They
+        ''' are bound as before, by returning Nothing. Any other type throws, and LoadProfile turns
+        ''' that into a Nothing result.
+        ''' </summary>
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            For Each ownAssembly As Reflection.Assembly In {GetType(Profile).Assembly, GetType(Fill).Assembly}
+                If ownAssembly.GetName().Name = assemblyName.Split(","c)(0).Trim() AndAlso ownAssembly.GetType(typeName) IsNot Nothing Then Return Nothing
+            Next
+            If IsProfileFrameworkType(assemblyName, typeName) Then Return Nothing
+            Throw New SerializationException("Unexpected type in profile file: " & typeName)
+        End Function
+    End Class
 
 End Class
 End Namespace

@@ -19,6 +19,7 @@ Namespace Util.Mir2ProfileSettings
 
         Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As System.Type
             Dim typeToDeserialize As Type = Nothing
+            Dim isProfileFrameworkType As Boolean = ProfileSettings.Profile.IsProfileFrameworkType(assemblyName, typeName)
             Dim currentAssemblyName As String = "MirDotNet, Version=" & Application.ProductVersion.ToString & ", Culture=neutral, PublicKeyToken=b1bbfba2450b1583"
             ' The assembly version recorded in the file is discarded, so types always bind against
             ' the running application's version.
@@ -44,9 +45,11 @@ Namespace Util.Mir2ProfileSettings
             ElseIf typeName.StartsWith("MirDotNet.") Then
                 typeName = typeName.Replace("MirDotNet.", mir2StringSearch)
             End If
-            ' Type.GetType returns Nothing when the name cannot be resolved, and that Nothing is
-            ' passed back unchanged.
+            ' Type.GetType returns Nothing when the name cannot be resolved. That Nothing is passed
+            ' back unchanged for the framework types that a profile holds; any other type throws,
+            ' and LoadProfile turns that into a Nothing result.
             typeToDeserialize = Type.GetType(String.Format("{0}, {1}", typeName, assemblyName))
+            If typeToDeserialize Is Nothing AndAlso Not isProfileFrameworkType Then Throw New SerializationException("Unexpected type in profile file: " & typeName)
             Return typeToDeserialize
         End Function
 
