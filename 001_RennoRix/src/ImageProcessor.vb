@@ -339,7 +339,6 @@ Public Class ImageProcessor
             Dim qualityMinimum As Integer = 1
             Dim qualityMaximum As Integer = 100
             Dim qualityMiddle As Integer = Nothing
-            Dim qualityMiddleOld As Integer = 0
             Dim qualityMiddleSize As Integer = Nothing
             ' Each round takes the middle of the range with Convert.ToInt32, which rounds .5 to
             ' even, so 1 and 100 give 50. qualityMinimum always fits and qualityMaximum always
@@ -353,11 +352,9 @@ Public Class ImageProcessor
                 Else
                     qualityMinimum = qualityMiddle
                 End If
-                qualityMiddleOld = qualityMinimum
-                If qualityMaximum - qualityMinimum <= 1 Then Exit Do
-            Loop While 1 = 1
+            Loop While qualityMaximum - qualityMinimum > 1
             'Save final optimised image
-            SaveJpeg(imageFileName, qualityMiddleOld, writePropertyItems)
+            SaveJpeg(imageFileName, qualityMinimum, writePropertyItems)
         Catch ex As Exception
             Throw New ImageProcessorException("SaveJpegWithTargetSize Method: Unhandled exception occured")
         End Try

@@ -228,7 +228,8 @@ Friend Class Profile
     ''' </summary>
     Friend Shared Function IsProfileFrameworkType(ByVal assemblyName As String, ByVal typeName As String) As Boolean
         Dim profileFrameworkTypes As Type() = {GetType(Color), GetType(Drawing2D.HatchStyle), GetType(ArrayList)}
-        Return Array.Exists(profileFrameworkTypes, Function(t) t.FullName = typeName AndAlso t.Assembly.GetName().Name = assemblyName.Split(","c)(0).Trim())
+        Dim simpleAssemblyName As String = assemblyName.Split(","c)(0).Trim()
+        Return Array.Exists(profileFrameworkTypes, Function(t) t.FullName = typeName AndAlso t.Assembly.GetName().Name = simpleAssemblyName)
     End Function
 
     ''' <summary>
@@ -243,8 +244,9 @@ Friend Class Profile
         ''' that into a Nothing result.
         ''' </summary>
         Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            Dim simpleAssemblyName As String = assemblyName.Split(","c)(0).Trim()
             For Each ownAssembly As Reflection.Assembly In {GetType(Profile).Assembly, GetType(Fill).Assembly}
-                If ownAssembly.GetName().Name = assemblyName.Split(","c)(0).Trim() AndAlso ownAssembly.GetType(typeName) IsNot Nothing Then Return Nothing
+                If ownAssembly.GetName().Name = simpleAssemblyName AndAlso ownAssembly.GetType(typeName) IsNot Nothing Then Return Nothing
             Next
             If IsProfileFrameworkType(assemblyName, typeName) Then Return Nothing
             Throw New SerializationException("Unexpected type in profile file: " & typeName)
